@@ -1,0 +1,134 @@
+Partial Public Class PLdisplay
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Returns the ledger's net debit from its opening figures plus every posted row; a net credit
+    ''' or any error returns 0.
+    ''' </summary>
+    Function DebitBalance(ByVal id As Integer, ByVal leg As String) As Double
+        Dim l As DataSet = New DataSet
+        Dim s, s1, bal As Double
+        Dim d As DataSet
+
+        s1 = 0
+        s = 0
+        bal = 0
+        Try
+            st = "select * from Ledger where LName=?"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", If(leg, String.Empty))
+            d = New DataSet
+            r = adp.Fill(d, "cha")
+            ' Only the first matching Ledger row is read; with no match the opening figures stay
+            ' 0.
+            If r <> 0 Then
+                Dim desc_type, codeNo As String
+                desc_type = d.Tables("cha").Rows(0).Item(7).ToString()
+                ' Items 8 and 9 are added to the debit and credit sums; an empty cell fails
+                ' conversion and the method returns 0.
+                s1 = d.Tables("cha").Rows(0).Item(8).ToString()
+                s = d.Tables("cha").Rows(0).Item(9).ToString()
+            End If
+
+            l = New DataSet
+
+            ' The id is an Integer, so the table name is always L followed by digits.
+            st = "SELECT * from L" & id
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            r = adp.Fill(l, "INV")
+
+            Dim dr, cr As Double
+            dr = 0
+            cr = 0
+            ' Val reads a blank or non-numeric cell as 0.
+            For i As Integer = 0 To r - 1
+                dr = dr + Val(l.Tables("INV").Rows(i).Item(5).ToString())
+                cr = cr + Val(l.Tables("INV").Rows(i).Item(6).ToString())
+            Next
+
+            dr = dr + s1
+            cr = cr + s
+            ' For example, debit 500 + 100 against credit 250 gives 350; a credit of 700 would
+            ' give 0.
+            bal = dr - cr
+            If bal > 0 Then
+                bal = Math.Abs(bal)
+            Else
+                bal = 0
+            End If
+        Catch ex As Exception
+
+        End Try
+        Return bal
+    End Function
+
+    Private Sub costAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles costAc.SelectedIndexChanged
+        Try
+            Dim con As Double
+            Dim co As Integer
+            co = LedgerId(costAc.Text)
+
+            con = DebitBalance(co, costAc.Text)
+            costAmt.Text = con
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub salAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles salAc.SelectedIndexChanged
+        Try
+            Dim con As Double
+            Dim co As Integer
+            co = LedgerId(salAc.Text)
+
+            con = DebitBalance(co, salAc.Text)
+            salAmt.Text = con
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub SecAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expAc.SelectedIndexChanged
+        Try
+            Dim con As Double
+            Dim co As Integer
+            co = LedgerId(expAc.Text)
+
+            con = DebitBalance(co, expAc.Text)
+            expAmt.Text = con
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub BankAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankAc.SelectedIndexChanged
+        Try
+            Dim con As Double
+            Dim co As Integer
+            co = LedgerId(BankAc.Text)
+
+            ' The bank account shows its credit balance, unlike the other three lists.
+            con = CreditBalance(co, BankAc.Text)
+            BankAmt.Text = con
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+#Region "Form Display"
+
+    Private Sub updat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updat.Click
+        Dim LE As New LedgerEntry
+        LE.Show()
+    End Sub
+
+#End Region
+
+    Public Structure commodity
+        Public openS As Double
+        Public Pur As Double
+        Public Sal As Double
+        Public closeS As Double
+    End Structure
+
+End Class
