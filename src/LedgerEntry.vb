@@ -427,4 +427,52 @@ Partial Public Class LedgerEntry
         dg1.DataSource = ds
         dg1.DataMember = "cha"
     End Sub
+    Public Function LedgerId(ByVal ln As String) As Integer
+        Try
+            st = "select * from Ledger  where Lname=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("@Lname", If(ln, ""))
+            Dim ds As New DataSet()
+            r = adp.Fill(ds, "cha")
+            ' r is the number of rows filled, and any nonzero count is True. Column 0 of the first
+            ' match is the ledger id.
+            If r Then
+                Return Val(ds.Tables("cha").Rows(0)(0).ToString)
+            Else
+                Return 0
+            End If
+        Catch ex As Exception
+            MsgBox("Not Created." & ex.ToString)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Shows the rows of the given query in dg1, puts the row count in co, and totals columns six
+    ''' and seven.
+    ''' </summary>
+    Sub dispVoucher(ByVal ss As String)
+        Try
+            st = ss
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            dg1.DataSource = ds
+            r = adp.Fill(ds, "cha")
+            co.Text = r
+            dg1.DataSource = ds
+            dg1.DataMember = "cha"
+            Dim td, tc As Double
+            td = 0 : tc = 0
+            For i = 0 To r - 1
+                ' Val reads blank or non-numeric cells as 0. Amounts of 100 and 250.5 give totD
+                ' "350.50".
+                td = td + Val(ds.Tables("cha").Rows(i).Item(5).ToString)
+                tc = tc + Val(ds.Tables("cha").Rows(i).Item(6).ToString)
+            Next
+            totD.Text = Format(td, "0.00")
+            totc.Text = Format(tc, "0.00")
+        Catch ex As Exception
+            MsgBox("Not Created." & ex.ToString)
+        End Try
+    End Sub
+
 End Class

@@ -131,4 +131,64 @@ Partial Public Class PLdisplay
         Public closeS As Double
     End Structure
 
+    ''' <summary>
+    ''' Returns the ledger's balance only when it is a credit balance, as a positive figure, and 0
+    ''' otherwise. Example: debits 500 and credits 800 give -300, so 300 is returned. Any failure,
+    ''' such as a blank opening figure that cannot convert, also returns 0.
+    ''' </summary>
+    Public Function CreditBalance(ByVal id As Integer, ByVal leg As String) As Double
+        Dim ds As New DataSet
+        Dim op_amt As Double = 0
+        Dim op_dr As Double = 0
+        Dim total As Double = 0
+        Try
+
+            st = "select * from Ledger where LName=?"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("@LName", leg)
+            Dim ds1 As New DataSet
+            r = adp.Fill(ds1, "cha")
+            If r <> 0 Then
+                Dim obt As String
+
+                obt = ds1.Tables("cha").Rows(0).Item(7).ToString
+                ' The opening figures from columns 8 and 9 are folded into the debit and credit
+                ' totals, so an account with no postings still shows its opening balance.
+                op_amt = ds1.Tables("cha").Rows(0).Item(8).ToString
+                op_dr = ds1.Tables("cha").Rows(0).Item(9).ToString
+
+            End If
+
+
+            ''''''''''''''''''''''ledger balance'''''''''''''''''''''''''
+            ds = New DataSet
+            ' Each ledger's postings are read from its own table, named "L" followed by the id.
+            st = "SELECT * from L" & id
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            r = adp.Fill(ds, "INV")
+            Dim tot_dr, tot_cr As Double
+            tot_dr = 0 : tot_cr = 0
+            For i = 0 To r - 1
+                ' Column 5 holds debits and column 6 credits. Val turns blank cells into 0, so
+                ' empty rows add nothing.
+                tot_dr = tot_dr + Val(ds.Tables("INV").Rows(i).Item(5).ToString)
+                tot_cr = tot_cr + Val(ds.Tables("INV").Rows(i).Item(6).ToString)
+            Next
+            tot_dr = tot_dr + op_amt
+            tot_cr = tot_cr + op_dr
+            total = tot_dr - tot_cr
+            If total < 0 Then
+                total = Math.Abs(total)
+            Else
+                total = 0
+            End If
+
+
+        Catch ex As Exception
+
+        End Try
+        Return total
+
+    End Function
+
 End Class

@@ -1,0 +1,1 @@
+CREATE TABLE Dealer (DealerCode TEXT, GroupName TEXT, Dname TEXT);
