@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' The tests share the program's one connection and its forms: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>What the tests share: a fresh database, queries on it, and forms driven as a user would.</summary>
 Public Module Helpers
     ''' <summary>Deletes the database so that the next open makes it anew from PesticideRetail.sql.</summary>
