@@ -24,6 +24,25 @@ Public Module Helpers
         Return ds.Tables("t").Rows
     End Function
 
+    Public Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+        Dim c As Object = Activator.CreateInstance(GetType(Module1).Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql, Module1.cn)
+        For Each v In values
+            c.Parameters.AddWithValue("?", v)
+        Next
+        Module1.cn.Open()
+        Try
+            c.ExecuteNonQuery()
+        Finally
+            Module1.cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A ledger row and its L table, as the ledger screens write them.</summary>
+    Public Sub MakeLedger(ByVal id As Integer, ByVal name As String, ByVal group As String, ByVal nature As String)
+        Exec("insert into Ledger values(?,?,?,?,'0','','','01-04-2026',0,0,'')", id, name, group, nature)
+        Exec("create table L" & id & " (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text)")
+    End Sub
+
     Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Return Rows(sql, values)(0)(0)
     End Function
