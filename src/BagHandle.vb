@@ -212,14 +212,15 @@ Public Class BagHandle
             If cn.State = ConnectionState.Closed Then cn.Open()
 
             ' There is one stock row per date. The first movement on a date inserts a row with qn
-            ' in its fourth column. Later movements add qn to Production on the existing row.
+            ' in Production, its third column. Later movements add qn to Production on the
+            ' existing row.
             If oper = "save" Then
                 st = "select * from stock" & chh & " where SDate=?"
                 adp = New OleDb.OleDbDataAdapter(SqlCmd(st, rdat.Text))
                 ds1 = New DataSet()
                 r = adp.Fill(ds1, "cha")
                 If r = 0 Then
-                    st = "insert into stock" & chh & " values(?,0,0," & qn & ",0)"
+                    st = "insert into stock" & chh & " values(?,0," & qn & ",0,0)"
                 Else
                     st = "update stock" & chh & " set Production=Production+" & qn & "  where cdate(SDate)=cdate(?)"
                 End If
@@ -251,8 +252,8 @@ Public Class BagHandle
         Try
             If cn.State = ConnectionState.Closed Then cn.Open()
 
-            ' This follows the same layout as GunnyPur: a new date's row is inserted with qn in
-            ' its fourth column, and an existing row has qn added to Delivered.
+            ' This follows the same pattern as GunnyPur on Delivered: a new date's row is inserted
+            ' with qn in its fourth column, and an existing row has qn added to Delivered.
             If oper = "save" Then
                 st = "select * from stock" & chh & " where SDate=?"
                 adp = New OleDb.OleDbDataAdapter(SqlCmd(st, rdat.Text))

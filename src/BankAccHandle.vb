@@ -192,7 +192,7 @@ Public Class BankAccHandle
             st = ss
             adp = New OleDbDataAdapter(st, cn)
             Dim ds As New DataSet()
-            dg1.DataSource = ds
+            dg2.DataSource = ds
             r = adp.Fill(ds, "cha")
             co2.Text = r
             dg2.DataSource = ds

@@ -73,7 +73,7 @@ Public Class BankDeposit
                 ' must follow the order of the ? marks in the SQL.
                 adp = New OleDb.OleDbDataAdapter(st, cn)
                 adp.SelectCommand.Parameters.AddWithValue("?", idno.Text)
-                adp.SelectCommand.Parameters.AddWithValue("?", dban.Text)
+                adp.SelectCommand.Parameters.AddWithValue("?", toBan.Text)
                 adp.SelectCommand.Parameters.AddWithValue("?", dche.Text)
                 Dim ds1 As DataSet = New DataSet
                 r = adp.Fill(ds1, "cha")

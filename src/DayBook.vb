@@ -118,9 +118,9 @@ Public Class DayBook
                     Credit = ds10.Tables("INV").Rows(j)(5).ToString
                     ds11 = New DataSet
 
-                    ' The indices below assume SaleItem has exactly 13 columns (0 to 12). That
-                    ' puts Vehicle at 13 and the three charge name and amount pairs at 14 to
-                    ' 19. Adding or removing an item column shifts every index.
+                    ' The indices below assume SaleItem has exactly 16 columns (0 to 15). That
+                    ' puts Vehicle at 16 and the three charge name and amount pairs at 17 to
+                    ' 22. Adding or removing an item column shifts every index.
                     st = "select ii.*,mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from SaleMaster mm,SaleItem ii  where mm.Challan=ii.Challan and vNo=" & vNo & " and Commodity=?"
                     adp = New OleDbDataAdapter(st, cn)
                     adp.SelectCommand.Parameters.AddWithValue("@Commodity", pName)
@@ -140,8 +140,8 @@ Public Class DayBook
                             Rate = ds11.Tables("INV").Rows(y)(5).ToString
                             Amount = ds11.Tables("INV").Rows(y)(11).ToString
                             bname = ds11.Tables("INV").Rows(y)(12).ToString
-                            Lname = ds11.Tables("INV").Rows(y)(13).ToString
-                            ' For example, RICE with columns 12 and 13 as X and Y, invoice 5,
+                            Lname = ds11.Tables("INV").Rows(y)(16).ToString
+                            ' For example, RICE with columns 12 and 16 as X and Y, invoice 5,
                             ' weight 10 and rate 2500 gives "RICE,X, Y, S.Inv=5, 10qtl. X
                             ' 2500".
                             LedgerName = pName & "," & bname & ", " & Lname & inv & ", " & Weight & "qtl. X " & Rate
@@ -153,8 +153,8 @@ Public Class DayBook
 
                         ' The charges come from the master table, so they are read from the
                         ' first row only and each is written once per voucher.
-                        ival = ds11.Tables("INV").Rows(0)(14).ToString
-                        ds2 = ds11.Tables("INV").Rows(0)(15).ToString
+                        ival = ds11.Tables("INV").Rows(0)(17).ToString
+                        ds2 = ds11.Tables("INV").Rows(0)(18).ToString
                         ' A blank or zero charge amount adds no line.
                         If Val(ds2) <> 0 Then
                             LedgerName = ival
@@ -171,8 +171,8 @@ Public Class DayBook
 
                         End If
 
-                        tval = ds11.Tables("INV").Rows(0)(16).ToString
-                        ds3 = ds11.Tables("INV").Rows(0)(17).ToString
+                        tval = ds11.Tables("INV").Rows(0)(19).ToString
+                        ds3 = ds11.Tables("INV").Rows(0)(20).ToString
                         If Val(ds3) <> 0 Then
                             LedgerName = tval
                             Credit = ds3
@@ -186,8 +186,8 @@ Public Class DayBook
 
                         End If
 
-                        fval = ds11.Tables("INV").Rows(0)(18).ToString
-                        ds4 = ds11.Tables("INV").Rows(0)(19).ToString
+                        fval = ds11.Tables("INV").Rows(0)(21).ToString
+                        ds4 = ds11.Tables("INV").Rows(0)(22).ToString
                         If Val(ds4) <> 0 Then
                             LedgerName = fval
                             Credit = ds4
@@ -228,7 +228,7 @@ Public Class DayBook
                     Credit = ds10.Tables("INV").Rows(j)(5).ToString
                     ds11 = New DataSet
 
-                    st = "select ii.*,mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from PurchaseRiceMaster mm,PurchaseRiceItem ii  where mm.Challan=ii.Challan and vNo=" & vNo & " and Commodity=?"
+                    st = "select ii.*,mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from PurchaseMaster mm,PurchaseItem ii  where mm.Challan=ii.Challan and vNo=" & vNo & " and Commodity=?"
                     adp = New OleDbDataAdapter(st, cn)
                     adp.SelectCommand.Parameters.AddWithValue("@Commodity", pName)
                     x = adp.Fill(ds11, "INV")
@@ -245,7 +245,7 @@ Public Class DayBook
                             Rate = ds11.Tables("INV").Rows(y)(5).ToString
                             Amount = ds11.Tables("INV").Rows(y)(11).ToString
                             bname = ds11.Tables("INV").Rows(y)(12).ToString
-                            Lname = ds11.Tables("INV").Rows(y)(13).ToString
+                            Lname = ds11.Tables("INV").Rows(y)(16).ToString
                             LedgerName = pName & "," & bname & ", " & Lname & inv & ", " & Weight & "qtl. X " & Rate
                             Debit = Amount
                             AddLedgerPrint(vNo, vDate, LedgerName, vType, Debit, "0")
@@ -253,8 +253,8 @@ Public Class DayBook
 
                         Next
 
-                        ival = ds11.Tables("INV").Rows(0)(14).ToString
-                        ds2 = ds11.Tables("INV").Rows(0)(15).ToString
+                        ival = ds11.Tables("INV").Rows(0)(17).ToString
+                        ds2 = ds11.Tables("INV").Rows(0)(18).ToString
                         If Val(ds2) <> 0 Then
                             LedgerName = ival
                             Debit = ds2
@@ -268,8 +268,8 @@ Public Class DayBook
 
                         End If
 
-                        tval = ds11.Tables("INV").Rows(0)(16).ToString
-                        ds3 = ds11.Tables("INV").Rows(0)(17).ToString
+                        tval = ds11.Tables("INV").Rows(0)(19).ToString
+                        ds3 = ds11.Tables("INV").Rows(0)(20).ToString
                         If Val(ds3) <> 0 Then
                             LedgerName = tval
                             Debit = ds3
@@ -283,8 +283,8 @@ Public Class DayBook
 
                         End If
 
-                        fval = ds11.Tables("INV").Rows(0)(18).ToString
-                        ds4 = ds11.Tables("INV").Rows(0)(19).ToString
+                        fval = ds11.Tables("INV").Rows(0)(21).ToString
+                        ds4 = ds11.Tables("INV").Rows(0)(22).ToString
                         If Val(ds4) <> 0 Then
                             LedgerName = fval
                             Debit = ds4

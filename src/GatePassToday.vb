@@ -400,10 +400,10 @@ Public Class GatePassToday
             Dim tbX As Integer
 
             With PrintDocument1.DefaultPageSettings
-                tbY = 0
-                tbH = 0
-                tbW = 0
-                tbX = 0
+                tbY = .PaperSize.Height - .Margins.Top - .Margins.Bottom
+                tbH = .PaperSize.Height - .Margins.Top - .Margins.Bottom
+                tbW = .PaperSize.Width - .Margins.Left - .Margins.Right
+                tbX = .Margins.Left
             End With
 
             Dim CharsPerPage As Integer = CInt(Math.Round(tbY / 1))

@@ -205,12 +205,8 @@ Public Class stock
 
     Private Sub perrepo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles perrepo.Click
 
-        ' The PADDY check picks a different report layout through the shared Type value.
-        If (cnam.Text.ToUpper.Contains("PADDY")) Then
-            Type = "stockcommPaddy"
-        Else
-            Type = "stockcomm"
-        End If
+        ' Every commodity, paddy or not, prints through the one stock report RepotPRINT knows.
+        Type = "stockcommPaddy"
         If cnam.Text = "" Then
             MsgBox("Empty Commodity.")
             Exit Sub
