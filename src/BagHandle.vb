@@ -506,13 +506,16 @@ Public Class BagHandle
             cmd.ExecuteNonQuery()
             st = "select  * from  Bag"
             Call showItem(st)
-            ' Stock is reversed from what is on screen (Trd2, bag.Text, rdat), not from the
-            ' deleted row. The record must have been loaded through rNo first. Sale and Loss both
-            ' go to GunnySale, because only Purchase goes through GunnyPur.
+            ' Stock is reversed by the bag count of the deleted row, so an update that changes the
+            ' count on screen takes back what was stored; the type and date are those on screen
+            ' (Trd2, rdat). Sale and Loss both go to GunnySale, because only Purchase goes through
+            ' GunnyPur.
+            Dim oldBags As String = bag.Text
+            If r1 <> 0 Then oldBags = ds1.Tables("cha").Rows(0).Item(3).ToString
             If Trd2.Checked Then
-                Call GunnyPur("delete", "BAG", bag.Text)
+                Call GunnyPur("delete", "BAG", oldBags)
             Else
-                Call GunnySale("delete", "BAG", bag.Text)
+                Call GunnySale("delete", "BAG", oldBags)
             End If
             st = "select * from Ledger order by LName"
             adp = New OleDb.OleDbDataAdapter(st, cn)
