@@ -62,4 +62,76 @@ Public Class BuiltFormsTests
             Assert.EndsWith("Successfully Delete.", boxes.All)
         End Using
     End Sub
+    <Fact>
+    Public Sub BankAccountListsGivesStatementTakesLoanAndDeletes()
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of BankAccHandle)()
+            Click(f, "accState")
+            Assert.Contains("Select Ledger  Name.", boxes.All)
+            f.bna.Text = "State Bank"
+            f.bacno.Text = "1234"
+            f.rd1.Checked = True
+            f.bDat.Value = New Date(2026, 4, 1)
+            Click(f, "Save")
+            Dim id = Scalar("select IdNo from BankMaster")
+            Exec("insert into L" & id & " values(1,'05-12-2026','Cr','Cash','Contra',2000,0,'')")
+            Exec("insert into L" & id & " values(2,'12-12-2026','Dr','Cash','Contra',0,500,'')")
+            Exec("insert into L1 values(2,'12-12-2026','Cr',?,'Contra',500,0,'')", f.leg.Text)
+            Click(f, "disp")
+            Assert.Equal("1", f.co1.Text)
+            f.loanA.Text = "50000"
+            Click(f, "Button2")
+            Assert.Equal("50000", Scalar("select HeadType from Ledger where IDno=?", id))
+            f.dp1.Value = New Date(2026, 12, 10)
+            f.dp2.Value = New Date(2026, 12, 31)
+            Click(f, "accState")
+            ' The statement fills dg2; the bank list stays in dg1.
+            Assert.True(f.dg1.Columns.Contains("AcNo"))
+            Assert.Equal({"1", "-500.00"}, {f.co2.Text, f.cbal.Text})
+            Dim rp = Report().Rows(0)
+            Assert.Equal({"State Bank-OD, 1234 Book", "2000", "1500", "Available Balance=51500"}, {rp("HeadLedger"), CStr(rp("OpenDebit")), CStr(rp("CloseCredit")), rp("Remark")})
+            Click(f, "dele")
+            f.Close()
+            Assert.Equal(0, Rows("select * from BankMaster").Count + Rows("select * from L1").Count)
+            Assert.ThrowsAny(Of Exception)(Function() Rows("select * from L" & id))
+        End Using
+    End Sub
+    <Fact>
+    Public Sub BankBookCarriesOpeningAndClosingOfTheRange()
+        MakeLedger(100, "State Bank-C/A, 1234", "Cash & Bank Balances", "Assets")
+        Exec("update Ledger set OpenDr=1000 where IDno=100")
+        Exec("insert into L100 values(1,'05-12-2026','Cr','Cash','Contra',2000,0,'')")
+        Exec("insert into L100 values(2,'12-12-2026','Dr','Cash','Contra',0,500,'')")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of BankBook)()
+            Click(f, "print")
+            Assert.Contains("Select Ledger  Name.", boxes.All)
+            f.leg.Text = "State Bank-C/A, 1234"
+            f.dp1.Value = New Date(2026, 12, 10)
+            f.dp2.Value = New Date(2026, 12, 31)
+            Click(f, "print")
+            f.Close()
+        End Using
+        Dim rp = Report()
+        Assert.Equal(1, rp.Rows.Count)
+        Assert.Equal({"3000", "0", "0", "2500", "Available Balance=2500"}, {CStr(rp.Rows(0)("OpenDebit")), CStr(rp.Rows(0)("OpenCredit")), CStr(rp.Rows(0)("CloseDebit")), CStr(rp.Rows(0)("CloseCredit")), rp.Rows(0)("Remark")})
+    End Sub
+
+    <Fact>
+    Public Sub CashBookCarriesOpeningAndClosingOfTheRange()
+        Exec("insert into L1 values(1,'01-12-2026','Cr','Sales','Receipt',800,0,'')")
+        Exec("insert into L1 values(2,'10-12-2026','Dr','Rent','Payment',0,300,'')")
+        Exec("insert into L1 values(3,'11-12-2026','Cr','Ram Traders','Receipt',100,0,'')")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of CashBook)()
+            f.dp1.Value = New Date(2026, 12, 5)
+            f.dp2.Value = New Date(2026, 12, 31)
+            Click(f, "print")
+            f.Close()
+            Assert.Equal("", boxes.All)
+        End Using
+        Dim rp = Report()
+        Assert.Equal({"Rent", "Ram Traders"}, rp.Rows.Cast(Of DataRow).Select(Function(row) CStr(row("Lname"))))
+        Assert.Equal({"Cash Book", "800", "600"}, {rp.Rows(0)("HeadLedger"), CStr(rp.Rows(0)("OpenDebit")), CStr(rp.Rows(0)("CloseCredit"))})
+    End Sub
 End Class
