@@ -134,4 +134,93 @@ Public Class BuiltFormsTests
         Assert.Equal({"Rent", "Ram Traders"}, rp.Rows.Cast(Of DataRow).Select(Function(row) CStr(row("Lname"))))
         Assert.Equal({"Cash Book", "800", "600"}, {rp.Rows(0)("HeadLedger"), CStr(rp.Rows(0)("OpenDebit")), CStr(rp.Rows(0)("CloseCredit"))})
     End Sub
+    <Fact>
+    Public Sub CashReceiptIsShownPickedAndDeleted()
+        MakeLedger(100, "Ram Traders", "Sundry Debtors", "Assets")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of CashReceive)()
+            f.recFrom.Text = "Ram Traders"
+            Click(f, "save")
+            Assert.Contains("Empty  Amount.", boxes.All)
+            f.dAmt.Text = "500"
+            Click(f, "save")
+            Click(f, "Button2")
+            Click(f, "disp")
+            Assert.Equal({"1", "500.00"}, {f.co.Text, f.cbal.Text})
+            Run(f, "dg1_CellClick", New DataGridViewCellEventArgs(0, 0))
+            Assert.Equal({"Ram Traders", "500"}, {f.recFrom.Text, f.dAmt.Text})
+            Click(f, "dele")
+            f.Close()
+            Assert.EndsWith("Successfully Deleted.", boxes.All)
+        End Using
+        Assert.Equal(0, Rows("select * from L1").Count + Rows("select * from L100").Count + Rows("select * from Voucher").Count)
+    End Sub
+    <Fact>
+    Public Sub BankDepositTakesCashAndNeftRefusesARepeatedChequeAndDeletes()
+        Exec("insert into BankMaster values(100,'State Bank-C/A, 1234','C/A','State Bank','','1234','01-04-2026','')")
+        MakeLedger(100, "State Bank-C/A, 1234", "Cash & Bank Balances", "Assets")
+        MakeLedger(101, "Ram Traders", "Sundry Debtors", "Assets")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of BankDeposit)()
+            Run(f, "toBan_Click")
+            f.toBan.SelectedIndex = 0
+            f.toAcno.SelectedIndex = 0
+            Assert.Equal("State Bank-C/A, 1234", f.lna.Text)
+            f.rd11.PerformClick()
+            f.dAmt.Text = "1000"
+            Click(f, "save")
+            f.rd22.PerformClick()
+            f.recFrom.Text = "Ram Traders"
+            f.dche.Text = "UTR77"
+            f.dAmt.Text = "5000"
+            Click(f, "save")
+            f.dAmt.Text = "5000"
+            Click(f, "save")
+            Assert.Equal("The Cheque Already Deposited.", boxes.All)
+            Click(f, "disp")
+            Assert.Equal({"2", "6000.00"}, {f.co.Text, f.totD.Text})
+            Assert.Equal({"Contra", "Receipt Journal"}, Rows("select vType from L100 order by vNo").Cast(Of DataRow).Select(Function(row) CStr(row(0))))
+            Assert.Equal("1000", CStr(Scalar("select Credit from L1 where Lname='State Bank-C/A, 1234'")))
+            Assert.Equal("State Bank", Scalar("select Bank from BankItem where ChequeRefNo='UTR77'"))
+            Run(f, "dg1_CellClick", New DataGridViewCellEventArgs(0, 1))
+            Click(f, "dele")
+            f.Close()
+        End Using
+        Assert.Equal(0, Rows("select * from L101").Count + Rows("select * from BankItem where vNo=2").Count + Rows("select * from Voucher where vNo=2").Count)
+        Assert.Equal(1, Rows("select * from L100").Count)
+    End Sub
+    <Fact>
+    Public Sub DepositInterestIsBookedAgainstTheDepositPicked()
+        Exec("insert into BankMaster values(100,'State Bank-C/A, 1234','C/A','State Bank','','1234','01-04-2026','')")
+        MakeLedger(100, "State Bank-C/A, 1234", "Cash & Bank Balances", "Assets")
+        MakeLedger(101, "Interest  on Deposits", "Indirect Incomes", "Incomes")
+        Exec("insert into DepositsMaster values('Fixed Deposit','FD-1',0,10000,'01-06-2026','01-06-2027','State Bank',11000,'one year')")
+        Using boxes As New MsgBoxes
+            ' As the bank menu's "Interest on Deposits" button opens it.
+            Dim f As New BankDeposit
+            f.BankDeposit_Load(f, EventArgs.Empty)
+            f.recFrom.Text = "Interest  on Deposits"
+            f.FD.Visible = True
+            f.rd11.Visible = False
+            f.Show()
+            Run(f, "toBan_Click")
+            f.toBan.SelectedIndex = 0
+            f.toAcno.SelectedIndex = 0
+            Run(f, "dNam_Click")
+            f.dNam.SelectedIndex = 0
+            f.dNo.SelectedIndex = 0
+            Assert.Equal({"10000", "01-06-2026", "State Bank", "one year"}, {f.amt.Text, f.dat.Text, f.atNam.Text, f.Note.Text})
+            f.rd22.PerformClick()
+            f.dche.Text = "INT-1"
+            f.dAmt.Text = "800"
+            Click(f, "save")
+            Click(f, "showDepre")
+            Assert.Equal("1", f.co.Text)
+            f.Close()
+            Assert.Equal("", boxes.All)
+        End Using
+        Dim d = Rows("select * from DepositsItem")(0)
+        Assert.Equal({"Fixed Deposit", "FD-1", "1", "800"}, {d(0), d(1), CStr(d(2)), CStr(d(4))})
+        Assert.Equal("800", CStr(Scalar("select Credit from L101")))
+    End Sub
 End Class
