@@ -223,4 +223,35 @@ Public Class BuiltFormsTests
         Assert.Equal({"Fixed Deposit", "FD-1", "1", "800"}, {d(0), d(1), CStr(d(2)), CStr(d(4))})
         Assert.Equal("800", CStr(Scalar("select Credit from L101")))
     End Sub
+    <Fact>
+    Public Sub DayBookExpandsTheDaysSaleAndPurchaseMemosIntoTheirItems()
+        MakeLedger(100, "RICE", "Direct Incomes", "Incomes")
+        MakeLedger(101, "Ram Traders", "Sundry Debtors", "Assets")
+        MakeLedger(102, "Shyam Mills", "Sundry Creditors", "Liabilities")
+        ' A sale memo and a purchase memo on credit, as the memo screens write them: master, item
+        ' and the journal rows of the commodity and the party.
+        Exec("insert into Voucher values(1,'10-12-2026')")
+        Exec("insert into SaleMaster values(5,'10-12-2026','Ram Traders','Bazar','WB01','',1,50,12550,'Loading','Ram Traders','',0,0,0,0,0,'',0,'',0)")
+        Exec("insert into SaleItem values(5,'RICE',10,50,5,2500,12500,0,0,0,0,12500,'Swarna',0,0,'1006')")
+        Exec("insert into L100 values(1,'10-12-2026','Dr','Ram Traders','Sale Journal',0,12500,'')")
+        Exec("insert into L101 values(1,'10-12-2026','Cr','RICE','Sale Journal',12550,0,'')")
+        Exec("insert into Voucher values(2,'10-12-2026')")
+        Exec("insert into PurchaseMaster values(7,'10-12-2026','Shyam Mills','Hat','WB02','',2,30,8030,'Unloading','Shyam Mills','','',0,'',0)")
+        Exec("insert into PurchaseItem values(7,'RICE',8,40,3.2,2500,8000,0,0,0,0,8000,'Swarna',0,0,'1006')")
+        Exec("insert into L100 values(2,'10-12-2026','Cr','Shyam Mills','Purchase Journal',8000,0,'')")
+        Exec("insert into L102 values(2,'10-12-2026','Dr','RICE','Purchase Journal',0,8030,'')")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of DayBook)()
+            f.dp1.Value = New Date(2026, 12, 10)
+            f.dp2.Value = New Date(2026, 12, 10)
+            Click(f, "print")
+            f.Close()
+            Assert.Equal("", boxes.All)
+        End Using
+        Dim rp = Report()
+        Assert.Equal({"Loading|0|50", "Ram Traders|12550|0", "RICE,Swarna, WB01, S.Inv=5, 5qtl. X 2500|0|12500",
+                      "RICE,Swarna, WB02, P.Inv=7, 3.2qtl. X 2500|8000|0", "Shyam Mills|0|8030", "Unloading|30|0"},
+                     rp.Rows.Cast(Of DataRow).Select(Function(row) row("Lname") & "|" & row("Debit") & "|" & row("Credit")).OrderBy(Function(x) x, StringComparer.OrdinalIgnoreCase))
+        Assert.Equal("For the Day of 10-12-2026", rp.Rows(0)("Period"))
+    End Sub
 End Class
