@@ -254,4 +254,62 @@ Public Class BuiltFormsTests
                      rp.Rows.Cast(Of DataRow).Select(Function(row) row("Lname") & "|" & row("Debit") & "|" & row("Credit")).OrderBy(Function(x) x, StringComparer.OrdinalIgnoreCase))
         Assert.Equal("For the Day of 10-12-2026", rp.Rows(0)("Period"))
     End Sub
+    <Fact>
+    Public Sub GatePassListsTheVehiclesSaleIsCreatedAndPrintsOnOnePage()
+        Exec("insert into SaleMaster values(5,'10-12-2026','Ram Traders','Bazar','WB01','',1,0,0,'','','',0,0,0,0,0,'',0,'',0)")
+        Exec("insert into SaleItem values(5,'RICE',10,50,5,2500,12500,0,0,0,0,12500,'Swarna',0,0,'1006')")
+        Exec("insert into SaleItem values(5,'RICE_BRAN',4,50,2,900,1800,0,0,0,0,1800,'',0,0,'2302')")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of GatePassToday)()
+            f.tno.Text = "WB01"
+            f.sdat.Value = New Date(2026, 12, 10)
+            Click(f, "creaSunCr")
+            Assert.Equal({"2", "14", "7"}, {f.co.Text, f.totB.Text, f.totQ.Text})
+            Click(f, "cnew")
+            Assert.Equal("1", f.cNo.Text)
+            f.cdat.Value = New Date(2026, 12, 10)
+            Click(f, "Button1")
+            Assert.Equal(2, Rows("select * from GatePass where PassNo=1 and Vehicle='WB01'").Count)
+            Click(f, "Button1")
+            Assert.Contains("Gate Pass No. Already Exist.", boxes.All)
+            Dim pages = f.PrintDocument1.PagesPrinted
+            Click(f, "Button2")
+            Assert.Equal(pages + 1, f.PrintDocument1.PagesPrinted)
+            Assert.Contains("No.of Items=2,  Total Bags=14", boxes.Texts.Last())
+            f.Close()
+        End Using
+    End Sub
+    <Fact>
+    Public Sub StockRegisterAndSummaryCarryTheCommoditysMovements()
+        Using boxes As New MsgBoxes
+            ' Started afresh, no opening date has been read yet, and no commodity exists.
+            Module1.startDat = Nothing
+            Dim f = Open(Of stock)()
+            Click(f, "creat")
+            Assert.Contains("First Set Opening Balance Date", boxes.All)
+            f.Close()
+            ' A commodity as SetOpening makes it: its Commo row, its stock table with the opening row.
+            Exec("insert into Commo values('RICE',2500,100,'01-12-2026','Qtl','1006')")
+            Exec("create table stockRICE (SDate Text, Opening number, Production number, Delivered number, Closing number)")
+            Exec("insert into stockRICE values('01-12-2026',100,0,0,0)")
+            Exec("insert into stockRICE values('05-12-2026',0,30,20,0)")
+            f = Open(Of stock)()
+            Click(f, "creat")
+            Assert.EndsWith("Current Opening Balance Date =01-12-2026 |  Account Successfully Created.", boxes.All)
+            Assert.Equal(DateDiff(DateInterval.Day, New Date(2026, 12, 1), Date.Today) + 1, Rows("select * from stockRICETemp").Count)
+            Dim day = Rows("select Opening, Production, Total, Delivered, Closing from stockRICETemp where SDate='05-12-2026'")(0)
+            Assert.Equal({"100", "30", "130", "20", "110"}, day.ItemArray.Select(Function(v) CStr(v)))
+            f.dp1.Value = New Date(2026, 12, 1)
+            f.dp2.Value = New Date(2026, 12, 10)
+            Click(f, "weekly")
+            Dim sum = Report().Rows(0)
+            Assert.Equal({"RICE ( HSN - 1006 )", "100", "30", "130", "20", "110"}, {sum("Commodity"), CStr(sum("Opening")), CStr(sum("Production")), CStr(sum("Total")), CStr(sum("Delivered")), CStr(sum("Closing"))})
+            ' The hidden period display and its print of one commodity's register.
+            f.cnam.Text = "RICE"
+            Run(f, "periodic_Click")
+            Run(f, "perrepo_Click")
+            Assert.Equal(10, Report().Rows.Count)
+            f.Close()
+        End Using
+    End Sub
 End Class
