@@ -4,6 +4,10 @@ Public Class BuiltFormsTests
         FreshDb()
         ' MainMenu_Load reads the table list at start; the delete loops walk it.
         Module1.loadTables()
+        ' A failed test may have left its forms open.
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
     End Sub
 
     ''' <summary>Runs a form's event handler by name, as its control would.</summary>
@@ -62,6 +66,7 @@ Public Class BuiltFormsTests
             Assert.EndsWith("Successfully Delete.", boxes.All)
         End Using
     End Sub
+
     <Fact>
     Public Sub BankAccountListsGivesStatementTakesLoanAndDeletes()
         Using boxes As New MsgBoxes
@@ -96,6 +101,7 @@ Public Class BuiltFormsTests
             Assert.ThrowsAny(Of Exception)(Function() Rows("select * from L" & id))
         End Using
     End Sub
+
     <Fact>
     Public Sub BankBookCarriesOpeningAndClosingOfTheRange()
         MakeLedger(100, "State Bank-C/A, 1234", "Cash & Bank Balances", "Assets")
@@ -134,6 +140,7 @@ Public Class BuiltFormsTests
         Assert.Equal({"Rent", "Ram Traders"}, rp.Rows.Cast(Of DataRow).Select(Function(row) CStr(row("Lname"))))
         Assert.Equal({"Cash Book", "800", "600"}, {rp.Rows(0)("HeadLedger"), CStr(rp.Rows(0)("OpenDebit")), CStr(rp.Rows(0)("CloseCredit"))})
     End Sub
+
     <Fact>
     Public Sub CashReceiptIsShownPickedAndDeleted()
         MakeLedger(100, "Ram Traders", "Sundry Debtors", "Assets")
@@ -155,6 +162,7 @@ Public Class BuiltFormsTests
         End Using
         Assert.Equal(0, Rows("select * from L1").Count + Rows("select * from L100").Count + Rows("select * from Voucher").Count)
     End Sub
+
     <Fact>
     Public Sub BankDepositTakesCashAndNeftRefusesARepeatedChequeAndDeletes()
         Exec("insert into BankMaster values(100,'State Bank-C/A, 1234','C/A','State Bank','','1234','01-04-2026','')")
@@ -189,6 +197,7 @@ Public Class BuiltFormsTests
         Assert.Equal(0, Rows("select * from L101").Count + Rows("select * from BankItem where vNo=2").Count + Rows("select * from Voucher where vNo=2").Count)
         Assert.Equal(1, Rows("select * from L100").Count)
     End Sub
+
     <Fact>
     Public Sub DepositInterestIsBookedAgainstTheDepositPicked()
         Exec("insert into BankMaster values(100,'State Bank-C/A, 1234','C/A','State Bank','','1234','01-04-2026','')")
@@ -223,13 +232,14 @@ Public Class BuiltFormsTests
         Assert.Equal({"Fixed Deposit", "FD-1", "1", "800"}, {d(0), d(1), CStr(d(2)), CStr(d(4))})
         Assert.Equal("800", CStr(Scalar("select Credit from L101")))
     End Sub
+
     <Fact>
     Public Sub DayBookExpandsTheDaysSaleAndPurchaseMemosIntoTheirItems()
         MakeLedger(100, "RICE", "Direct Incomes", "Incomes")
         MakeLedger(101, "Ram Traders", "Sundry Debtors", "Assets")
         MakeLedger(102, "Shyam Mills", "Sundry Creditors", "Liabilities")
-        ' A sale memo and a purchase memo on credit, as the memo screens write them: master, item
-        ' and the journal rows of the commodity and the party.
+        ' A sale memo and a purchase memo booked as journals: master, item, and the rows of the
+        ' commodity's and the party's ledgers. The day book leaves out cash 'Sale' rows.
         Exec("insert into Voucher values(1,'10-12-2026')")
         Exec("insert into SaleMaster values(5,'10-12-2026','Ram Traders','Bazar','WB01','',1,50,12550,'Loading','Ram Traders','',0,0,0,0,0,'',0,'',0)")
         Exec("insert into SaleItem values(5,'RICE',10,50,5,2500,12500,0,0,0,0,12500,'Swarna',0,0,'1006')")
@@ -254,6 +264,7 @@ Public Class BuiltFormsTests
                      rp.Rows.Cast(Of DataRow).Select(Function(row) row("Lname") & "|" & row("Debit") & "|" & row("Credit")).OrderBy(Function(x) x, StringComparer.OrdinalIgnoreCase))
         Assert.Equal("For the Day of 10-12-2026", rp.Rows(0)("Period"))
     End Sub
+
     <Fact>
     Public Sub GatePassListsTheVehiclesSaleIsCreatedAndPrintsOnOnePage()
         Exec("insert into SaleMaster values(5,'10-12-2026','Ram Traders','Bazar','WB01','',1,0,0,'','','',0,0,0,0,0,'',0,'',0)")
@@ -279,6 +290,7 @@ Public Class BuiltFormsTests
             f.Close()
         End Using
     End Sub
+
     <Fact>
     Public Sub StockRegisterAndSummaryCarryTheCommoditysMovements()
         Using boxes As New MsgBoxes
