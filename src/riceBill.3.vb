@@ -256,7 +256,7 @@ Partial Public Class riceBill
         Try
             ' Truck numbers are offered from earlier bills, one of each, and read again on every
             ' click.
-            st = "select distinct Truck from billMaster order by 1"
+            st = "select distinct Vehicle from billMaster order by 1"
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
@@ -319,9 +319,7 @@ Partial Public Class riceBill
             r = adp.Fill(ds1, "cha")
             bno.Items.Clear()
             For i = 0 To r - 1
-                ' Here the list gets the full stored bill numbers without the four-character cut,
-                ' unlike the lists filled on load and on click.
-                bno.Items.Add(ds1.Tables("cha").Rows(i)(0))
+                bno.Items.Add(ds1.Tables("cha").Rows(i)(0).ToString.Substring(4))
             Next
             st = "select distinct Bill_Type from billmaster"
             adp = New OleDbDataAdapter(st, cn)
