@@ -262,6 +262,77 @@ Partial Public Class BSdisplay
 
     End Sub
 
+    ''' <summary>
+    ''' Saves the balance sheet as one BSpint row, the slots reset_Click reads back, and prints it.
+    ''' </summary>
+    Private Sub BalSheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalSheet.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from BSpint"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+
+            Dim v(83) As Object
+            v(1) = Val(cBal.Text)
+            v(11) = Val(SCAmt.Text)
+            v(71) = Val(gstAmt.Text)
+            v(73) = Val(CloseAmt.Text)
+            v(75) = Val(SDAmt.Text)
+            ' Each list fills its name/amount pairs from its first slot: BSLoan 2-9, BSLiability
+            ' 12-23, BSSecurity 62-69, BSBank 76-83.
+            Dim lists() As String = {"BSLoan", "BSLiability", "BSSecurity", "BSBank"}
+            Dim first() As Integer = {2, 12, 62, 76}
+            Dim pairs() As Integer = {4, 6, 4, 4}
+            For k = 0 To 3
+                st = "select * from " & lists(k)
+                adp = New OleDbDataAdapter(st, cn)
+                Dim ds As New DataSet
+                r = adp.Fill(ds, "cha")
+                For i = 0 To Math.Min(r, pairs(k)) - 1
+                    v(first(k) + 2 * i) = ds.Tables("cha").Rows(i).Item(0)
+                    v(first(k) + 2 * i + 1) = ds.Tables("cha").Rows(i).Item(1)
+                Next
+            Next
+
+            st = "insert into BSpint values(?" & String.Concat(Enumerable.Repeat(",?", 83)) & ")"
+            cmd = New OleDbCommand(st, cn)
+            For Each x In v
+                cmd.Parameters.AddWithValue("?", If(x, DBNull.Value))
+            Next
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+        weerepo_Click(sender, e)
+    End Sub
+
+    Private Sub remov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles remov.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from BSpint"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+
+            st = "select * from BSpint"
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "INV")
+            co.Text = r
+            dg1.DataSource = ds
+            dg1.DataMember = "INV"
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
     Private Sub dgSum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgSum.Click
 
         ' Calculate the count of selected cells in the DataGridView.
@@ -307,7 +378,21 @@ Partial Public Class BSdisplay
 
 
     Private Sub PLdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ds As New DataSet
 
+        st = "select * from Ledger order by LName"
+        adp = New OleDbDataAdapter(st, cn)
+        r = adp.Fill(ds, "cha")
+        lAc.Items.Clear()
+        OutAc.Items.Clear()
+        SecAc.Items.Clear()
+        BankAc.Items.Clear()
+        For i = 0 To r - 1
+            lAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            OutAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            SecAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            BankAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+        Next
     End Sub
 
 

@@ -5,6 +5,36 @@ Partial Public Class BSdisplay
 
     End Sub
 
+    Private Sub dg2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellClick
+        Try
+            If e.RowIndex < 0 Or e.RowIndex = dg2.RowCount - 1 Then
+                Exit Sub
+            End If
+            lAc.Text = dg2.Rows(e.RowIndex).Cells.Item(0).Value.ToString()
+            lAmt.Text = dg2.Rows(e.RowIndex).Cells.Item(1).Value.ToString()
+
+        Catch ex As Exception
+            MsgBox("Check Selection." & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub dg2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellContentClick
+
+    End Sub
+
+    Private Sub dg3_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg3.CellClick
+        Try
+            If e.RowIndex < 0 Or e.RowIndex = dg3.RowCount - 1 Then
+                Exit Sub
+            End If
+            OutAc.Text = dg3.Rows(e.RowIndex).Cells.Item(0).Value.ToString()
+            OutAmt.Text = dg3.Rows(e.RowIndex).Cells.Item(1).Value.ToString()
+
+        Catch ex As Exception
+            MsgBox("Check Selection." & ex.ToString)
+        End Try
+    End Sub
+
     Private Sub dg4_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg4.CellClick
         Try
             ' A negative index is a header click. The last row is skipped because when the grid
@@ -166,6 +196,24 @@ Partial Public Class BSdisplay
             dg5.DataSource = dsi
             dg5.DataMember = "cha"
 
+        Catch ex As Exception
+
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub LoanRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoanRemo.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+
+            st = "delete from BSLoan where Ledger=?"
+
+            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@Ledger", lAc.Text)
+            cmd.ExecuteNonQuery()
         Catch ex As Exception
 
         Finally

@@ -284,6 +284,36 @@ Partial Public Class BSdisplay
 #Region "Pur Return"
 
     Sub purExp()
+        Dim totalAmt As Double = 0
+        Try
+            Dim ty As Integer
+            Try
+                ty = LedgerId("Purchase")
+                st = "select sum(Debit) from L" & ty
+                adp = New OleDb.OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                If ds1.Tables("cha").Rows(0).Item(0).ToString <> "" Then
+                    totalAmt += Val(ds1.Tables("cha").Rows(0).Item(0).ToString)
+                End If
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
+
+
+            If (cn.State = ConnectionState.Closed) Then
+                Call cn.Open()
+            End If
+
+            st = "update PLToByMaster set to2='Purchase',to2amt=" & totalAmt
+            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
 
     End Sub
 
@@ -425,7 +455,7 @@ a1:    End Function
             End Try
 
             st3 = "select sum(mi.Qty*FreightRate + mi.Qty*LoadingRate + mi.Qty*UnloadingRate) from MemoItem mi, MemoMaster mm, RateDealer rd, dealer dd where mm.DealerCode=rd.DealerCode AND  mi.MemoNo=mm.MemoNo and mm.DealerCode=dd.DealerCode"
-            odbcd4 = New Odbc.OdbcDataAdapter(st3, Connect4)
+            odbcd4 = New Odbc.OdbcDataAdapter(st3, Connect3)
             ds28 = New DataSet
             Try
                 i2 = odbcd4.Fill(ds28, "cha")

@@ -184,7 +184,35 @@ Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
         End Try
     End Sub
     Sub purExp()
+        Dim prc As Double = 0
+        Try
+            Dim ln As Integer
+            Try
+                ln = LedgerId("Purchase")
+                st = "select sum(Debit) from L" & ln
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                If ds1.Tables("cha").Rows(0).Item(0).ToString <> "" Then
+                    prc = prc + Val(ds1.Tables("cha").Rows(0).Item(0).ToString)
+                End If
 
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
+
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "update PLToByMaster set to2='Purchase',to2amt=" & prc
+            cmd = New System.Data.OleDb.OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
     End Sub
 
     Function LedgerId(ByVal ln As String) As Integer

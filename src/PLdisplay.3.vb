@@ -209,6 +209,106 @@ Partial Public Class PLdisplay
         f2.Show()
     End Sub
 
+    Private Sub BalSheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalSheet.Click
+        ti.Text = "Profit & Loss Account for the Year Ended on " & dp2.Text
+        Try
+            Try
+                If cn.State = ConnectionState.Closed Then
+                    cn.Open()
+                End If
+                Try
+                    st = "delete from  PLpint"
+                    cmd = New OleDbCommand(st, cn)
+                    cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                End Try
+                Try
+                    st = "delete from  PLToByMaster"
+                    cmd = New OleDbCommand(st, cn)
+                    cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                End Try
+                Try
+                    st = "delete from  PLToByItem"
+                    cmd = New OleDbCommand(st, cn)
+                    cmd.ExecuteNonQuery()
+                Catch ex As Exception
+                End Try
+
+                st = "insert into PLToByMaster(PLid) values(1)"
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
+
+            Catch ex As Exception
+            Finally
+                cn.Close()
+            End Try
+
+            Call openExp()
+            Call purExp()
+            Call truckExp()
+            Call saleIncome()
+            Call PurRetIncome()
+            Call closeIncome()
+            Call otherDirExpIncome()
+            Call Indirect()
+            Try
+                If cn.State = ConnectionState.Closed Then
+                    cn.Open()
+                End If
+                st = "insert into PLpint SELECT m.*,i.toLeg,i.toLegamt,i.ByLeg,i.ByLegamt from PLToByMaster m, PLToByItem i where m.PLid=i.PLid "
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
+
+                st = "update PLpint set Period=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", dp1.Text & " To " & dp2.Text)
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            Finally
+                cn.Close()
+            End Try
+
+            Dim da As New DataSet
+            st = "select * from PLpint"
+            stPrint = st
+            adp = New OleDbDataAdapter(st, cn)
+            r = adp.Fill(da, "INV")
+            co.Text = r
+            dg1.DataSource = da
+            dg1.DataMember = "INV"
+            Type = "PL"
+            Dim t As New RepotPRINT
+            t.Show()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub remov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles remov.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from PLpint"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+
+            st = "select * from PLpint"
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds2 As New DataSet
+            r = adp.Fill(ds2, "INV")
+            co.Text = r
+            dg1.DataSource = ds2
+            dg1.DataMember = "INV"
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
     Private Sub dgSum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgSum.Click
         Dim selectedCellCount As Integer
         selectedCellCount = dg1.GetCellCount(DataGridViewElementStates.Selected)
@@ -254,8 +354,21 @@ Partial Public Class PLdisplay
     End Sub
 
     Private Sub PLdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim ds As New DataSet
 
-
+        st = "select * from Ledger order by LName"
+        adp = New OleDbDataAdapter(st, cn)
+        r = adp.Fill(ds, "cha")
+        costAc.Items.Clear()
+        salAc.Items.Clear()
+        expAc.Items.Clear()
+        BankAc.Items.Clear()
+        For i = 0 To r - 1
+            costAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            salAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            expAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+            BankAc.Items.Add(ds.Tables("cha").Rows(i).Item(1).ToString)
+        Next
     End Sub
 
     Public Function GroupCreditBalance(ByVal gro As String) As Double

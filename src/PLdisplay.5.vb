@@ -115,6 +115,156 @@ Partial Public Class PLdisplay
         End Try
     End Sub
 
+#Region "Lists"
+    ' The four lists keep Ledger and Amount rows: Cost of Production in PLCost (dg2), Partner Salary
+    ' in PLSalary (dg3), Expenses in PLExpense (dg4), Cash At Bank in PLBank (dg5).
+
+    Private Sub ListShow(ByVal table As String, ByVal dg As DataGridView)
+        st = "select * from " & table
+        adp = New OleDb.OleDbDataAdapter(st, cn)
+        Dim dsi As New DataSet
+        r = adp.Fill(dsi, "cha")
+        dg.DataSource = dsi
+        dg.DataMember = "cha"
+    End Sub
+
+    Private Sub ListAdd(ByVal table As String, ByVal ac As ComboBox, ByVal amt As TextBox, ByVal dg As DataGridView)
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "insert into " & table & " values(?, ?)"
+            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@Ledger", ac.Text)
+            cmd.Parameters.AddWithValue("@Amount", CDbl(amt.Text))
+            cmd.ExecuteNonQuery()
+            ListShow(table, dg)
+        Catch ex As Exception
+
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub ListRemove(ByVal table As String, ByVal ac As ComboBox)
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from " & table & " where Ledger=?"
+            cmd = New OleDb.OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@Ledger", ac.Text)
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Copies the picked row into the entry boxes; a header click or the grid's empty last row is
+    ''' passed over.
+    ''' </summary>
+    Private Sub ListPick(ByVal dg As DataGridView, ByVal e As DataGridViewCellEventArgs, ByVal ac As ComboBox, ByVal amt As TextBox)
+        Try
+            If e.RowIndex < 0 Or e.RowIndex = dg.RowCount - 1 Then
+                Exit Sub
+            End If
+            ac.Text = dg.Rows(e.RowIndex).Cells.Item(0).Value.ToString()
+            amt.Text = dg.Rows(e.RowIndex).Cells.Item(1).Value.ToString()
+        Catch ex As Exception
+            MsgBox("Check Selection." & ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub CostAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CostAdd.Click
+        ListAdd("PLCost", costAc, costAmt, dg2)
+    End Sub
+
+    Private Sub SalAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalAdd.Click
+        ListAdd("PLSalary", salAc, salAmt, dg3)
+    End Sub
+
+    Private Sub ExpAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpAdd.Click
+        ListAdd("PLExpense", expAc, expAmt, dg4)
+    End Sub
+
+    Private Sub BankAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankAdd.Click
+        ListAdd("PLBank", BankAc, BankAmt, dg5)
+    End Sub
+
+    Private Sub CostRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CostRemo.Click
+        ListRemove("PLCost", costAc)
+    End Sub
+
+    Private Sub SalRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalRemo.Click
+        ListRemove("PLSalary", salAc)
+    End Sub
+
+    Private Sub ExpRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpRemo.Click
+        ListRemove("PLExpense", expAc)
+    End Sub
+
+    Private Sub BankRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankRemo.Click
+        ListRemove("PLBank", BankAc)
+    End Sub
+
+    Private Sub dg2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellClick
+        ListPick(dg2, e, costAc, costAmt)
+    End Sub
+
+    Private Sub dg3_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg3.CellClick
+        ListPick(dg3, e, salAc, salAmt)
+    End Sub
+
+    Private Sub dg4_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg4.CellClick
+        ListPick(dg4, e, expAc, expAmt)
+    End Sub
+
+    Private Sub dg5_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg5.CellClick
+        ListPick(dg5, e, BankAc, BankAmt)
+    End Sub
+
+    Private Sub dg2_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellContentClick
+
+    End Sub
+
+    Private Sub dg3_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg3.CellContentClick
+
+    End Sub
+
+    Private Sub dg4_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg4.CellContentClick
+
+    End Sub
+
+    Private Sub dg5_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg5.CellContentClick
+
+    End Sub
+
+    ''' <summary>
+    ''' Reloads the four lists and clears their entry boxes.
+    ''' </summary>
+    Private Sub reset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles reset.Click
+        Try
+            ListShow("PLCost", dg2)
+            ListShow("PLSalary", dg3)
+            ListShow("PLExpense", dg4)
+            ListShow("PLBank", dg5)
+            costAc.Text = ""
+            costAmt.Text = ""
+            salAc.Text = ""
+            salAmt.Text = ""
+            expAc.Text = ""
+            expAmt.Text = ""
+            BankAc.Text = ""
+            BankAmt.Text = ""
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+#End Region
+
 #Region "Form Display"
 
     Private Sub updat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updat.Click

@@ -36,6 +36,10 @@ CREATE TABLE BSLoan (Ledger Text, Amount number);
 CREATE TABLE BSLiability (Ledger Text, Amount number);
 CREATE TABLE BSSecurity (Ledger Text, Amount number);
 CREATE TABLE BSBank (Ledger Text, Amount number);
+CREATE TABLE PLCost (Ledger Text, Amount number);
+CREATE TABLE PLSalary (Ledger Text, Amount number);
+CREATE TABLE PLExpense (Ledger Text, Amount number);
+CREATE TABLE PLBank (Ledger Text, Amount number);
 CREATE TABLE PASSWORD (UserName Text, Pass Text, useStatus Text);
 -- Rows needed before first use, then one table L<IDno> per ledger
 INSERT INTO PLToByMaster VALUES (1, '', '', '', '', '', '', '', 0, 0, 0, 0, 0, 0, 0, '', '', '', '', '', '', '', 0, 0, 0, 0, 0, 0, 0);
