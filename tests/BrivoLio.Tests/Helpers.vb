@@ -78,3 +78,21 @@ Public Class MsgBoxes
         timer.Dispose()
     End Sub
 End Class
+
+''' <summary>The ODBC data sources of odbc.ini, each a database file in the working folder.</summary>
+Public Module Dsns
+    ''' <summary>Makes the DSN's database anew from its .sql, then runs the given statements on it.</summary>
+    Public Sub FreshDsn(ByVal name As String, ByVal ParamArray sql() As String)
+        IO.File.Delete(name & ".db")
+        Using c As New Odbc.OdbcConnection("Dsn=" & name)
+            c.Open()
+            For Each s In IO.File.ReadAllText(name & ".sql").Split(";"c).Concat(sql)
+                If s.Trim() <> "" Then
+                    Using cmd As New Odbc.OdbcCommand(s, c)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+        End Using
+    End Sub
+End Module
