@@ -63,11 +63,11 @@ INSERT INTO Ledger VALUES (16, 'Cash Discount Payment', 'Indirect Expenses', 'Ex
 INSERT INTO Ledger VALUES (17, 'Fual Expenses', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (18, 'T.D.S.', 'Advance & Deposits', 'Assets', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (19, 'Mill Labour Work', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
-INSERT INTO Ledger VALUES (20, 'Mill Bag Repair', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
-INSERT INTO Ledger VALUES (21, 'OT & Extra Labour Expense', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (20, 'Mill Bag Repair', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (21, 'OT & Extra Labour Expense', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (22, 'Electricity Duty', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (23, 'EPF Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
-INSERT INTO Ledger VALUES (24, 'Mutia Expenses', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (24, 'Mutia Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (25, 'Electrical Installation A/C', 'Fixed Assets', 'Assets', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (26, 'Office Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (27, 'Weight and Equipment', 'Fixed Assets', 'Assets', '0', '', '', '01-04-2025', 0, 0, '');
@@ -78,7 +78,7 @@ INSERT INTO Ledger VALUES (31, 'Refreshment Expenses', 'Indirect Expenses', 'Exp
 INSERT INTO Ledger VALUES (32, 'Printing & Stationery', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (33, 'Electric Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (34, 'Staff Welfare', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
-INSERT INTO Ledger VALUES (35, 'Mill Repairs & Maintanence', 'Direct Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (35, 'Mill Repairs & Maintanence', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (36, 'Depreciation W/o', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (37, 'I.T.Advance', 'Advance & Deposits', 'Assets', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (38, 'Drawings', 'Capital Account', 'Liabilities', '0', '', '', '01-04-2025', 0, 0, '');
@@ -91,6 +91,7 @@ INSERT INTO Ledger VALUES (44, 'Professional Tax', 'Indirect Expenses', 'Expense
 INSERT INTO Ledger VALUES (45, 'Panchyat Tax', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (46, 'Insurance Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (47, 'Pollution Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (48, 'Purchase', 'Purchase Accounts', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 CREATE TABLE L1 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L2 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L3 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
@@ -138,3 +139,4 @@ CREATE TABLE L44 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vTy
 CREATE TABLE L45 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L46 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L47 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
+CREATE TABLE L48 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);

@@ -5,8 +5,11 @@ Imports System.Reflection
 
 ''' <summary>What the tests share: a fresh database, queries on it, and forms driven as a user would.</summary>
 Public Module Helpers
-    ''' <summary>Deletes the database so that the next open makes it anew from PesticideRetail.sql.</summary>
+    ''' <summary>Closes the forms a test left open and deletes the database, so that the next open makes it anew from PesticideRetail.sql.</summary>
     Public Sub FreshDb()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
         Module1.cn.Close()
         IO.File.Delete("PesticideRetail.mdb")
         Module1.cn.Open()

@@ -3,29 +3,12 @@ Public Class PLBSTests
     Public Sub New()
         FreshDb()
         Module1.Type = ""
-        For Each x In Application.OpenForms.OfType(Of RepotPRINT).ToList()
-            x.Close()
-        Next
     End Sub
 
     Private Shared Function J(ByVal row As DataRow, ByVal ParamArray cols() As Object) As String
         Return String.Join("|", cols.Select(Function(c) row(c)))
     End Function
 
-    Private Shared Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim c As Object = Activator.CreateInstance(GetType(Module1).Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql, Module1.cn)
-        For Each v In values
-            c.Parameters.AddWithValue("?", v)
-        Next
-        Module1.cn.Open()
-        c.ExecuteNonQuery()
-        Module1.cn.Close()
-    End Sub
-
-    Private Shared Sub Ledger(ByVal id As Integer, ByVal name As String, ByVal group As String)
-        Exec("insert into Ledger values(?,?,?,'','0','','','01-04-2025',0,0,'')", id, name, group)
-        Exec("create table L" & id & " (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text)")
-    End Sub
 
     Private Shared Sub Post(ByVal id As Integer, ByVal vNo As Integer, ByVal debit As Double, ByVal credit As Double)
         Exec("insert into L" & id & " values(?,'01-05-2025','Dr','x','Journal',?,?,'')", vNo, debit, credit)
@@ -38,12 +21,11 @@ Public Class PLBSTests
     Private Shared Sub Books()
         ' The P&L has four slots for other direct expenses: keep one of the seeded ledgers.
         Exec("delete from Ledger where gName='Direct Expenses' and IDno<>8")
-        Ledger(48, "Purchase", "Direct Expenses")
         Post(48, 1, 300, 0)
         Post(48, 2, 200, 0)
         Post(8, 3, 70, 0)                   ' Mill Expenses
         Post(3, 4, 0, 50)                   ' Purchase Return
-        Ledger(49, "Commission", "Direct Incomes")
+        MakeLedger(49, "Commission", "Direct Incomes", "")
         Post(49, 5, 0, 30)
         Post(6, 6, 20, 0)                   ' Internet Expenses
         Post(4, 7, 0, 15)                   ' Weigh Bridge
@@ -97,8 +79,8 @@ Public Class PLBSTests
 
     <Fact>
     Public Sub BalanceSheetSavesResetsAndRemoves()
-        Ledger(48, "Term Loan", "Secured Loans")
-        Post(48, 1, 100, 1100)
+        MakeLedger(50, "Term Loan", "Secured Loans", "")
+        Post(50, 1, 100, 1100)
         Using boxes As New MsgBoxes
             Dim f = Open(Of BSdisplay)()
             f.lAc.SelectedItem = "Term Loan"

@@ -9,16 +9,6 @@ Public Class RiceBillTests
         Exec("insert into Commo values('Bran',10,0,'01-04-2025','Qtl','2302')")
     End Sub
 
-    ''' <summary>Runs a statement that returns no rows, through the program's OleDb stand-in as Rows does.</summary>
-    Private Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
-        Dim c As Object = Activator.CreateInstance(GetType(Module1).Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql, Module1.cn)
-        For Each v In values
-            c.Parameters.AddWithValue("?", v)
-        Next
-        Module1.cn.Open()
-        c.ExecuteNonQuery()
-        Module1.cn.Close()
-    End Sub
 
     ''' <summary>A commodity as the opening form leaves it: Commo row, stock table with its opening row, ledger.</summary>
     Private Sub Opening(ByVal name As String)
