@@ -6,7 +6,7 @@ Partial Public Class LedgerEntry
 
     Public WithEvents vty As System.Windows.Forms.ComboBox
 
-    Private Sub grpBal_Click(sender As Object, e As EventArgs)
+    Private Sub grpBal_Click(sender As Object, e As EventArgs) Handles grpBal.Click
         Try
             If grp.Text = "" Then
                 MsgBox("Select Group  Name.")
@@ -122,7 +122,7 @@ nextgrp:
     ''' <summary>
     ''' Sets the voucher type on every table in tables that has rows with this voucher number.
     ''' </summary>
-    Private Sub Button8_Click(sender As Object, e As EventArgs)
+    Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         If MessageBox.Show("Confirm Update The Entry?", "Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
@@ -155,7 +155,7 @@ nextgrp:
     ''' <summary>
     ''' Reloads the voucher numbers that belong to the picked date.
     ''' </summary>
-    Private Sub vdat_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub vdat_ValueChanged(sender As Object, e As EventArgs) Handles vdat.ValueChanged
         Try
             Dim str As String
             str = "select vNo from Voucher where vDate=?"

@@ -69,7 +69,7 @@ Partial Public Class LedgerEntry
                     ElseIf opT = "Sale Journal" And (vTy.Contains("RICE") Or vTy.Contains("HUSK")) Then
                         st = "select Commodity,NetAmt,BrandName from SaleItem where Challan=(select Challan from SaleMaster where vNo=" & oVNo & ")"
                     ElseIf opT = "Purchase Journal" And vTy.Contains("RICE") Then
-                        st = "select Commodity,NetAmt,BrandName from PurchaseRiceItem where Challan=(select Challan from PurchaseRiceMaster where vNo=" & oVNo & ")"
+                        st = "select Commodity,NetAmt,BrandName from PurchaseItem where Challan=(select Challan from PurchaseMaster where vNo=" & oVNo & ")"
                     End If
 
                     Try
@@ -122,7 +122,7 @@ Partial Public Class LedgerEntry
                     st = ""
                     If opT = "Purchase Journal" And vTy.Contains("RICE") Then
                         st = "select mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from "
-                        st = st & "PurchaseRiceMaster mm  where vNo=" & oVNo
+                        st = st & "PurchaseMaster mm  where vNo=" & oVNo
                     ElseIf opT = "Sale Journal" And (vTy.Contains("RICE") Or vTy.Contains("HUSK")) Then
                         st = "select mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from "
                         st = st & "SaleMaster mm  where vNo=" & oVNo
@@ -410,7 +410,7 @@ Partial Public Class LedgerEntry
         End Try
     End Sub
 
-    Private Sub sho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub sho_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles sho.Click
         coL.Visible = True
         st = "select * from Ledger order by LName"
         adp = New OleDbDataAdapter(st, cn)
@@ -473,6 +473,331 @@ Partial Public Class LedgerEntry
         Catch ex As Exception
             MsgBox("Not Created." & ex.ToString)
         End Try
+    End Sub
+
+    ' The layout of every L<IDno> table; {0} is the ledger's IDno.
+    Const LTable As String = "Create table L{0}(vNo number primary key,vDate Text,DrCr Text,Lname Text,vType Text,Debit Number,Credit Number,Remark Text)"
+
+    ''' <summary>
+    ''' Fills only the lists: the forms that open this one preset leg, grp, ladd, opDr and a nature
+    ''' radio before Show.
+    ''' </summary>
+    Private Sub LedgerEntry_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        leg_Click(sender, e)
+        grp_Click(sender, e)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        leg.Text = ""
+        grp.Text = ""
+        idno.Text = ""
+        lty.Text = ""
+        lna.Text = ""
+        ladd.Text = ""
+        rema.Text = ""
+        opDr.Text = "0"
+        opCr.Text = "0"
+        setNature("")
+        LedgerEntry_Load(sender, e)
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Me.Close()
+    End Sub
+
+    ' Nothing to do: the forms that open this one check the radios in code.
+    Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter, dg1.CellContentClick, rCas.CheckedChanged, rAs.CheckedChanged, rEx.CheckedChanged, rIn.CheckedChanged, rLi.CheckedChanged
+    End Sub
+
+    ''' <summary>
+    ''' Puts column col of the rows the query finds into a list or combo box and returns their count.
+    ''' </summary>
+    Function fillList(ByVal box As Object, ByVal ss As String, ByVal col As Integer, ByVal ParamArray v() As Object) As Integer
+        Try
+            adp = New OleDbDataAdapter(ss, cn)
+            For Each x In v
+                adp.SelectCommand.Parameters.AddWithValue("?", x)
+            Next
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            box.Items.Clear()
+            For i As Integer = 0 To r - 1
+                box.Items.Add(ds.Tables("cha").Rows(i).Item(col).ToString)
+            Next
+            Return r
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The nature radios stand in Panel2, and their texts are the natures of Ledger column 3.
+    ''' </summary>
+    Sub setNature(ByVal n As String)
+        For Each rb As RadioButton In Panel2.Controls
+            rb.Checked = (rb.Text = n)
+        Next
+    End Sub
+
+    Function nature() As String
+        nature = ""
+        For Each rb As RadioButton In Panel2.Controls
+            If rb.Checked Then nature = rb.Text
+        Next
+    End Function
+
+    Private Sub rAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rAs.Click, rEx.Click, rIn.Click, rLi.Click
+        fillList(grp, "select distinct gName from Ledger where gNature=? order by gName", 0, sender.Text)
+    End Sub
+
+    Private Sub grp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp.Click
+        fillList(grp, "select distinct gName from Ledger order by gName", 0)
+    End Sub
+
+    ''' <summary>
+    ''' A group picked from the list brings the nature of its first ledger, which Save needs.
+    ''' </summary>
+    Private Sub grp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grp.SelectedIndexChanged
+        Try
+            st = "select * from Ledger where gName=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", grp.Text)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If r <> 0 Then setNature(ds.Tables("cha").Rows(0).Item(3).ToString)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub leg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles leg.Click
+        fillList(leg, "select * from Ledger order by 2", 1)
+    End Sub
+
+    Private Sub leg_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles leg.SelectedIndexChanged
+        showLedger("select * from Ledger where LName=?", leg.Text)
+    End Sub
+
+    Private Sub idno_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles idno.Click
+        fillList(idno, "select IDno from Ledger order by IDno", 0)
+    End Sub
+
+    Private Sub idno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles idno.SelectedIndexChanged
+        showLedger("select * from Ledger where IDno=?", Val(idno.Text))
+    End Sub
+
+    Private Sub legL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles legL.SelectedIndexChanged
+        showLedger("select * from Ledger where LName=?", legL.Text)
+    End Sub
+
+    Private Sub grpL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles grpL.Click
+        co2.Text = fillList(legL, "select * from Ledger where gName=? order by LName", 1, grpL.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the form from the Ledger row the query finds and lists that ledger's vouchers.
+    ''' </summary>
+    Sub showLedger(ByVal ss As String, ByVal v As Object)
+        Try
+            adp = New OleDbDataAdapter(ss, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", v)
+            Dim ds As New DataSet
+            r = adp.Fill(ds, "cha")
+            If r = 0 Then
+                MsgBox("Ledger Not Present.")
+                Exit Sub
+            End If
+            With ds.Tables("cha").Rows(0)
+                idno.Text = .Item(0).ToString
+                leg.Text = .Item(1).ToString
+                grp.Text = .Item(2).ToString
+                setNature(.Item(3).ToString)
+                lty.Text = .Item(4).ToString
+                lna.Text = .Item(5).ToString
+                ladd.Text = .Item(6).ToString
+                opDat.Text = .Item(7).ToString
+                opDr.Text = .Item(8).ToString
+                opCr.Text = .Item(9).ToString
+                rema.Text = .Item(10).ToString
+                dispVoucher("select * from L" & .Item(0).ToString & " order by cdate(VDate),VNo")
+            End With
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub showall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showall.Click
+        co1.Text = fillList(grpL, "select distinct gName from Ledger order by gName", 0)
+        co2.Text = fillList(legL, "select * from Ledger order by LName", 1)
+        Try
+            st = "select * from Ledger order by gName, LName"
+            adp = New OleDbDataAdapter(st, cn)
+            Dim ds As New DataSet
+            dg1.DataSource = ds
+            r = adp.Fill(ds, "cha")
+            co.Text = r
+            dg1.DataSource = ds
+            dg1.DataMember = "cha"
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub dg1_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg1.CellClick
+        Try
+            If e.RowIndex < 0 Or e.RowIndex = dg1.RowCount - 1 Then
+                MsgBox("Selection is wrong. Double click on cell")
+                Exit Sub
+            End If
+            ' Show All puts Ledger rows in the grid; a picked ledger puts its L rows there.
+            If dg1.Columns(0).Name = "IDno" Then
+                showLedger("select * from Ledger where IDno=?", dg1.Rows(e.RowIndex).Cells(0).Value)
+            Else
+                vdat.Text = dg1.Rows(e.RowIndex).Cells(1).Value.ToString
+                vno.Text = dg1.Rows(e.RowIndex).Cells(0).Value.ToString
+            End If
+        Catch ex As Exception
+            MsgBox("Check Selection." & ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Adds the ten Ledger values that follow IDno, in the table's column order.
+    ''' </summary>
+    Sub addLedgerValues()
+        cmd.Parameters.AddWithValue("@LName", leg.Text)
+        cmd.Parameters.AddWithValue("@gName", grp.Text)
+        cmd.Parameters.AddWithValue("@gNature", nature())
+        cmd.Parameters.AddWithValue("@HeadType", lty.Text)
+        cmd.Parameters.AddWithValue("@PName", lna.Text)
+        cmd.Parameters.AddWithValue("@Address", ladd.Text)
+        cmd.Parameters.AddWithValue("@OpenDate", opDat.Text)
+        cmd.Parameters.AddWithValue("@OpenDr", Val(opDr.Text))
+        cmd.Parameters.AddWithValue("@OpenCr", Val(opCr.Text))
+        cmd.Parameters.AddWithValue("@Remark", rema.Text)
+    End Sub
+
+    Private Sub creat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles creat.Click
+        Try
+            If leg.Text = "" Or grp.Text = "" Then
+                MsgBox("Empty Data.")
+                Exit Sub
+            End If
+            If nature() = "" Then
+                MsgBox("Ledger Nature Not Choosen.")
+                Exit Sub
+            End If
+            If LedgerId(leg.Text) <> 0 Then
+                MsgBox("Ledger Already Present.")
+                Exit Sub
+            End If
+            ' The next IDno is max+1; an empty Ledger table gives 1.
+            st = "select max(IDno) from Ledger"
+            adp = New OleDbDataAdapter(st, cn)
+            ds1 = New DataSet
+            r = adp.Fill(ds1, "cha")
+            idno.Text = Val(ds1.Tables("cha").Rows(0).Item(0).ToString) + 1
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "insert into Ledger values(?,?,?,?,?,?,?,?,?,?,?)"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@IDno", Integer.Parse(idno.Text))
+            addLedgerValues()
+            cmd.ExecuteNonQuery()
+            st = String.Format(LTable, Integer.Parse(idno.Text))
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            MsgBox("Ledger Successfully Created")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps IDno, so the ledger's L table stays with it.
+    ''' </summary>
+    Private Sub updat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles updat.Click
+        Try
+            If idno.Text = "" Or leg.Text = "" Then
+                MsgBox("Ledger Not Selected.")
+                Exit Sub
+            End If
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "update Ledger set LName=?,gName=?,gNature=?,HeadType=?,PName=?,Address=?,OpenDate=?,OpenDr=?,OpenCr=?,Remark=? where IDno=?"
+            cmd = New OleDbCommand(st, cn)
+            addLedgerValues()
+            cmd.Parameters.AddWithValue("@IDno", Integer.Parse(idno.Text))
+            cmd.ExecuteNonQuery()
+            MsgBox("Ledger Successfully Updated")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub remov_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles remov.Click
+        Try
+            If idno.Text = "" Then
+                MsgBox("Ledger Not Selected.")
+                Exit Sub
+            End If
+            If MessageBox.Show("Confirm Delete? All Transactions will be deleted.", "Delete", MessageBoxButtons.YesNo, _
+                              MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+                Exit Sub
+            End If
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "delete from Ledger where IDno=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("@IDno", Integer.Parse(idno.Text))
+            cmd.ExecuteNonQuery()
+            st = "drop table L" & Integer.Parse(idno.Text)
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            MsgBox(" Successfully Deleted.")
+        Catch ex As Exception
+            MsgBox("Delete Error." & ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Runs one statement on the table L&lt;idno&gt;: {0} in ss stands for idno.
+    ''' </summary>
+    Sub tableJob(ByVal ss As String, ByVal msg As String)
+        Try
+            If idno.Text = "" Then
+                MsgBox("Ledger Not Selected.")
+                Exit Sub
+            End If
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = String.Format(ss, Integer.Parse(idno.Text))
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
+            MsgBox(msg)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles remove.Click
+        tableJob("drop table L{0}", "Table Removed.")
+    End Sub
+
+    Private Sub makEmpty_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles makEmpty.Click
+        If MessageBox.Show("Confirm Empty? All Transactions will be deleted.", "Empty", MessageBoxButtons.YesNo, _
+                          MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        tableJob("delete from L{0}", "Table Emptied.")
+    End Sub
+
+    Private Sub crea_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles crea.Click
+        tableJob(LTable, "Table Created.")
     End Sub
 
 End Class
