@@ -505,7 +505,7 @@ Partial Public Class LedgerEntry
         Me.Close()
     End Sub
 
-    ' Nothing to do: the forms that open this one check the radios in code.
+    ' Nothing to do on these events: the forms that open this one check the radios in code.
     Private Sub GroupBox1_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter, dg1.CellContentClick, rCas.CheckedChanged, rAs.CheckedChanged, rEx.CheckedChanged, rIn.CheckedChanged, rLi.CheckedChanged
     End Sub
 
