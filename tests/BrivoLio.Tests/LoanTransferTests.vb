@@ -6,13 +6,6 @@ Public Class LoanTransferTests
         FreshDb()
     End Sub
 
-    Private Sub Exec(ByVal sql As String)
-        Dim c As Object = Activator.CreateInstance(GetType(Module1).Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql, Module1.cn)
-        Module1.cn.Open()
-        c.ExecuteNonQuery()
-        Module1.cn.Close()
-    End Sub
-
     ''' <summary>Clicks the Purchase option and returns the LoanEntry it opens, filled for a purchase of 5000.</summary>
     Private Function FromPurchase(ByVal withLoan As Boolean) As LoanEntry
         Dim p = Open(Of Purchase)()
@@ -45,8 +38,7 @@ Public Class LoanTransferTests
 
     <Fact>
     Public Sub PurchaseWithLoanAlsoPostsTheLoanLedger()
-        Exec("insert into Ledger values(90,'Term Loan','Loan','Liabilities','0','','','01-04-2025',0,0,'')")
-        Exec("Create table L90(vNo number primary key,vDate Text,DrCr Text,Lname Text,vType Text,Debit Number,Credit Number,Remark Text)")
+        MakeLedger(90, "Term Loan", "Loan", "Liabilities")
         Using boxes As New MsgBoxes
             Dim f = FromPurchase(True)
             Assert.True(f.loan.Visible And f.loan1.Visible)
