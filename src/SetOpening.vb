@@ -52,7 +52,7 @@ Public Class SetOpening
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             Dim lno As Integer = Val(ds1.Tables("cha").Rows(0).Item(0).ToString) + 1
-            st = "insert into Ledger values(?,?,'Direct Incomes','Incomes','0','','',?,0,0,'')"
+            st = "insert into Ledger values(?,?,'Sales Accounts','Incomes','0','','',?,0,0,'')"
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", lno)
             cmd.Parameters.AddWithValue("?", cnam.Text)
