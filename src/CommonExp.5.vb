@@ -114,7 +114,7 @@ Partial Public Class CommonExp
         End Try
     End Sub
 
-    Private Sub dDat_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub dDat_ValueChanged(sender As Object, e As EventArgs) Handles dDat.ValueChanged
         chDat.Text = dDat.Text
     End Sub
 
@@ -331,10 +331,10 @@ Partial Public Class CommonExp
             Dim printFont As New Font("Courier New", 8, FontStyle.Bold)
             Dim PrintAreaHeight, PrintAreaWidth, marginLeft, marginTop As Integer
             With PrintDocument1.DefaultPageSettings
-                PrintAreaHeight = 0
-                PrintAreaWidth = 0
-                marginLeft = 0
-                marginTop = 0
+                PrintAreaHeight = .PaperSize.Height - .Margins.Top - .Margins.Bottom
+                PrintAreaWidth = .PaperSize.Width - .Margins.Left - .Margins.Right
+                marginLeft = .Margins.Left
+                marginTop = .Margins.Top
             End With
 
             Dim iNumberofLinesPerPage As Integer = Math.Round(PrintAreaHeight / 1)

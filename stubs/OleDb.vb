@@ -108,7 +108,7 @@ Namespace Global.System.Data.OleDb
                 c.Parameters.Add(New SqliteParameter("@p" & i, Jet.Value(Parameters(i))))
             Next
             ' INSERT INTO t SELECT … with no column list: Jet appends by field name.
-            Dim m As Match = Regex.Match(sql, "^\s*insert\s+into\s+(\S+)\s+(select\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            Dim m As Match = Regex.Match(sql, "^\s*insert\s+into\s+([^\s(]+)\s+(select\b.*)$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
             If m.Success Then
                 c.CommandText = m.Groups(2).Value
                 Dim names As New List(Of String)
