@@ -5,8 +5,11 @@ Imports System.Reflection
 
 ''' <summary>What the tests share: a fresh database, queries on it, and forms driven as a user would.</summary>
 Public Module Helpers
-    ''' <summary>Deletes the database so that the next open makes it anew from PesticideRetail.sql.</summary>
+    ''' <summary>Closes the forms a test left open and deletes the database, so that the next open makes it anew from PesticideRetail.sql.</summary>
     Public Sub FreshDb()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
         Module1.cn.Close()
         IO.File.Delete("PesticideRetail.mdb")
         Module1.cn.Open()
@@ -97,3 +100,21 @@ Public Class MsgBoxes
         timer.Dispose()
     End Sub
 End Class
+
+''' <summary>The ODBC data sources of odbc.ini, each a database file in the working folder.</summary>
+Public Module Dsns
+    ''' <summary>Makes the DSN's database anew from its .sql, then runs the given statements on it.</summary>
+    Public Sub FreshDsn(ByVal name As String, ByVal ParamArray sql() As String)
+        IO.File.Delete(name & ".db")
+        Using c As New Odbc.OdbcConnection("Dsn=" & name)
+            c.Open()
+            For Each s In IO.File.ReadAllText(name & ".sql").Split(";"c).Concat(sql)
+                If s.Trim() <> "" Then
+                    Using cmd As New Odbc.OdbcCommand(s, c)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+        End Using
+    End Sub
+End Module
