@@ -4,10 +4,6 @@ Public Class BuiltFormsTests
         FreshDb()
         ' MainMenu_Load reads the table list at start; the delete loops walk it.
         Module1.loadTables()
-        ' A failed test may have left its forms open.
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
     End Sub
 
     ''' <summary>Runs a form's event handler by name, as its control would.</summary>
@@ -235,7 +231,7 @@ Public Class BuiltFormsTests
 
     <Fact>
     Public Sub DayBookExpandsTheDaysSaleAndPurchaseMemosIntoTheirItems()
-        MakeLedger(100, "RICE", "Direct Incomes", "Incomes")
+        MakeLedger(100, "RICE", "Sales Accounts", "Incomes")
         MakeLedger(101, "Ram Traders", "Sundry Debtors", "Assets")
         MakeLedger(102, "Shyam Mills", "Sundry Creditors", "Liabilities")
         ' A sale memo and a purchase memo booked as journals: master, item, and the rows of the
