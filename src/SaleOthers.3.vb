@@ -351,10 +351,12 @@ Partial Public Class SaleOthers
     End Sub
 
 
-    Sub showItem(ByVal ddd As String)
+    Sub showItem(ByVal ddd As String, Optional ByVal chal As String = Nothing)
         Try
             st = ddd
             adp = New OleDbDataAdapter(st, cn)
+            ' A query with a ? takes the challan as its parameter.
+            If chal IsNot Nothing Then adp.SelectCommand.Parameters.AddWithValue("?", chal)
             dsDepo = New DataSet
             dg1.DataSource = dsDepo
             r = adp.Fill(dsDepo, "cha")
@@ -406,9 +408,7 @@ Partial Public Class SaleOthers
             Next
 
             totB.Text = Q
-            ' Adds the last row's less value to the net total. When no rows come back, the less
-            ' value still shown on the form is used.
-            fAmt.Text = totB.Text + 0 + less.Text
+            finalAmt()
             totQ.Text = tq
         Catch ex As Exception
             MsgBox(ex.ToString)

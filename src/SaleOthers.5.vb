@@ -287,7 +287,7 @@ Partial Public Class SaleOthers
 
     End Sub
 
-    Private Sub CGSTrat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CGSTrat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CGSTrat.TextChanged
 
     End Sub
 
@@ -524,5 +524,360 @@ Partial Public Class SaleOthers
 
     Private Sub idno_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles idno.SelectedIndexChanged
 
+    End Sub
+
+    Private Sub OtherAmt_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherAmt1.Leave, OtherAmt2.Leave, OtherAmt3.Leave
+        finalAmt()
+    End Sub
+
+    Private Sub OtherAmt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherAmt1.TextChanged, OtherAmt2.TextChanged, OtherAmt3.TextChanged
+
+    End Sub
+
+    ''' <summary>
+    ''' Offers every distinct charge name used before on a sale: OtherLess1 lists OtherCharge,
+    ''' OtherLess2 OtherCharge2 and OtherLess3 OtherCharge3.
+    ''' </summary>
+    Private Sub OtherLess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherLess1.Click, OtherLess2.Click, OtherLess3.Click
+        Try
+            Dim ol As ComboBox = sender
+            st = "select distinct " & If(ol Is OtherLess1, "OtherCharge", If(ol Is OtherLess2, "OtherCharge2", "OtherCharge3")) & " from SaleMaster order by 1"
+            adp = New OleDbDataAdapter(st, cn)
+            ds1 = New DataSet
+            r = adp.Fill(ds1, "cha")
+            ol.Items.Clear()
+            For i As Integer = 0 To r - 1
+                ol.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
+            Next
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub OtherLess_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherLess1.SelectedIndexChanged, OtherLess2.SelectedIndexChanged, OtherLess3.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub lessRat_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lessRat.Leave
+        Try
+            ' A Long, so the less amount is a whole number: 425 at 5% gives 21.
+            Dim x As Long = CDbl(amt.Text) * CDbl(lessRat.Text) / 100
+            less.Text = x
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub lessRat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lessRat.TextChanged
+
+    End Sub
+
+    Private Sub totB_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles totB.TextChanged
+        finalAmt()
+    End Sub
+
+    Private Sub cBuy_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBuy.TextChanged
+        ' A credit sale posts to the buyer's own ledger; a direct sale keeps the cash or bank one.
+        If cBuy.Text <> "Direct Sale" Then
+            lna.Text = cBuy.Text
+        End If
+    End Sub
+
+    Private Sub bNam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bNam.SelectedIndexChanged
+        Try
+            st = "select * from SaleMaster where Buyer=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", bNam.Text)
+            ds1 = New DataSet
+            r = adp.Fill(ds1, "cha")
+            ' The address comes from the first memo found for this buyer (column 3, BuyerAddress).
+            If r <> 0 Then
+                cAdd.Text = ds1.Tables("cha").Rows(0).Item(3).ToString
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub ratG_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratG.Leave
+        rat.Text = ratG.Text
+        rat_Leave(sender, e)
+    End Sub
+
+    Private Sub ratG_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ratG.TextChanged
+
+    End Sub
+
+    Private Sub UpdateBran_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateBran.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            ' The bran columns of finalS, written alone.
+            st = "update SaleMaster set Oil=?,FFA=?,OilPrem=?,OilRebate=?,FFARebate=? where Challan=?"
+            cmd = New OleDbCommand(st, cn)
+            For Each v As String In {oil.Text, ffa.Text, oilP.Text, oilR.Text, ffaR.Text, cNo.Text}
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            cmd.ExecuteNonQuery()
+            MsgBox(" Successfully Bran Updated.")
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Saves the item (SaleItem, in the column order showItem reads), takes its quantity off the
+    ''' commodity's stock and credits the sale to the commodity's ledger under the memo's voucher.
+    ''' Delete Item and Delete Memo undo each step.
+    ''' </summary>
+    Private Sub bsave_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bsave_1.Click
+        If cNo.Text = "" Or comm.Text = "" Or qt.Text = "" Then
+            MsgBox(" Empty Data.")
+            Exit Sub
+        End If
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "insert into SaleItem values(?,?,?,?,?,?,?,?,?,?,?,?,?,?,?,?)"
+            cmd = New OleDbCommand(st, cn)
+            For Each v As String In {cNo.Text, comm.Text, bag.Text, ckg.Text, qt.Text, rat.Text, amt.Text, CGSTrat.Text, lessRat.Text, CGSTamt.Text, less.Text, net.Text, uni.Text, SGSTrat.Text, SGSTamt.Text, hsn.Text}
+                cmd.Parameters.AddWithValue("?", v)
+            Next
+            cmd.ExecuteNonQuery()
+            RiceSale("save", comm.Text, qt.Text)
+            Dim id As Integer = LedgerId(comm.Text)
+            If id = 0 Then
+                MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.")
+                Exit Sub
+            End If
+            Try
+                st = "insert into L" & id & " values(?,?,'Dr',?,'Sale',0,?,?)"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vno.Text)
+                cmd.Parameters.AddWithValue("?", cdat.Text)
+                cmd.Parameters.AddWithValue("?", lna.Text)
+                cmd.Parameters.AddWithValue("?", net.Text)
+                cmd.Parameters.AddWithValue("?", crem.Text)
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                ' vNo is the key of the ledger table: a second item of the same commodity adds to
+                ' the memo's row.
+                st = "update L" & id & " set Credit=Credit+? where vNo=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", net.Text)
+                cmd.Parameters.AddWithValue("?", vno.Text)
+                cmd.ExecuteNonQuery()
+            End Try
+            showItem("select * from SaleItem where Challan=?", cNo.Text)
+        Catch ex As Exception
+            MsgBox("Improper Data." & Environment.NewLine & ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Undoes bsave_1 for the item last double-clicked in the list (or, when none was, the last
+    ''' item showItem put in the boxes).
+    ''' </summary>
+    Private Sub delete_item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_item.Click
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            st = "delete from SaleItem where Challan=? and Commodity=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", cNo.Text)
+            cmd.Parameters.AddWithValue("?", comm.Text)
+            If cmd.ExecuteNonQuery() = 0 Then
+                MsgBox(" Item Not Found.")
+                Exit Sub
+            End If
+            RiceSale("delete", comm.Text, qt.Text)
+            st = "delete from L" & LedgerId(comm.Text) & " where vNo=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", vno.Text)
+            cmd.ExecuteNonQuery()
+            showItem("select * from SaleItem where Challan=?", cNo.Text)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' RepotPRINT runs stPrint as it stands, so the memo (cNo) and the period (dp1 to dp2) to print
+    ''' are kept in the scratch table SalePrintKey, made on first use, which stPrint joins.
+    ''' </summary>
+    Sub SalePrint(ByVal ty As String, ByVal byChallan As Boolean)
+        Try
+            If cn.State = ConnectionState.Closed Then
+                cn.Open()
+            End If
+            Try
+                st = "delete from SalePrintKey"
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                st = "CREATE TABLE SalePrintKey (Challan number,FromDate Text,ToDate Text)"
+                cmd = New OleDbCommand(st, cn)
+                cmd.ExecuteNonQuery()
+            End Try
+            st = "insert into SalePrintKey values(?,?,?)"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", Val(cNo.Text))
+            cmd.Parameters.AddWithValue("?", dp1.Text)
+            cmd.Parameters.AddWithValue("?", dp2.Text)
+            cmd.ExecuteNonQuery()
+            cn.Close()
+            st = "select mm.*,ii.* from SaleMaster mm,SaleItem ii,SalePrintKey k where mm.Challan=ii.Challan and "
+            If byChallan Then
+                st = st & "mm.Challan=k.Challan"
+            Else
+                st = st & "cdate(mm.Challan_Date) between cdate(k.FromDate) and cdate(k.ToDate) order by cdate(mm.Challan_Date),mm.Challan"
+            End If
+            [Type] = ty
+            stPrint = st
+            Dim rp As New RepotPRINT
+            rp.Show()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Private Sub BillSumm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BillSumm.Click
+        SalePrint("BillSumm", False)
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        SalePrint("bill", True)
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        SalePrint("billDup", True)
+    End Sub
+
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        SalePrint("BillDetail", True)
+    End Sub
+
+    ''' <summary>
+    ''' Prints the saved memo as text: header, items, bran values, other charges and the net amount
+    ''' in words. The whole memo is shown first and printed only when confirmed (pFlag 1).
+    ''' </summary>
+    Private Sub print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles print.Click
+        u = {"", " One", " Two", " Three", " Four", " Five", " Six", " Seven", " Eight", " Nine"}
+        t = {"", " Ten", " Twenty", " Thirty", " Fourty", " Fifty", " Sixty", " Seventy", " Eighty", " Ninety"}
+        teen = {"", " Eleven", " Twelve", " Thirteen", " Fourteen", " Fifteen", " Sixteen", " Seventeen", " Eighteen", " Nineteen"}
+        Dim line As String = "----------------------------------------^--" & Environment.NewLine
+        Try
+            st = "select * from SaleMaster where Challan=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+            ds1 = New DataSet
+            r = adp.Fill(ds1, "cha")
+            If r = 0 Then
+                MsgBox("Id for Print Not Created.")
+                Exit Sub
+            End If
+            Dim m As DataRow = ds1.Tables("cha").Rows(0)
+            oi = m.Item(12).ToString : ff = m.Item(13).ToString
+            oiP = m.Item(14).ToString : oiR = m.Item(15).ToString : ffR = m.Item(16).ToString
+            OthChar1 = m.Item(9).ToString : OthAmt1 = m.Item(7).ToString
+            OthChar2 = m.Item(17).ToString : OthAmt2 = m.Item(18).ToString
+            OthChar3 = m.Item(19).ToString : OthAmt3 = m.Item(20).ToString
+            w = ""
+            nct(Int(Val(m.Item(8).ToString)))
+            printAmt = w & " Only."
+
+            ' Header, centred in 40 columns as the gate pass is.
+            TextToPrint = New String(" "c, 16) & "SALE MEMO" & Environment.NewLine & line
+            TextToPrint = TextToPrint & "GREENFIELD FARM SUPPLIES" & Environment.NewLine & "Riverside Market, Eastvale" & Environment.NewLine & line
+            TextToPrint = TextToPrint & "Memo No: " & m.Item(0).ToString & ",    Date: " & m.Item(1).ToString & Environment.NewLine
+            TextToPrint = TextToPrint & "Buyer  : " & m.Item(2).ToString & Environment.NewLine & "Address: " & m.Item(3).ToString & Environment.NewLine
+            TextToPrint = TextToPrint & "Vehicle: " & m.Item(4).ToString & Environment.NewLine & "Remark : " & m.Item(5).ToString & Environment.NewLine & line
+            forma = "{0,-18} {1,8} {2,8} {3,10}"
+            TextToPrint = TextToPrint & String.Format(forma, "Commodity", "Qty", "Rate", "Net") & Environment.NewLine & line
+
+            ' Items
+            st = "select * from SaleItem where Challan=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+            ds1 = New DataSet
+            count = adp.Fill(ds1, "cha")
+            totamt = 0
+            For Each it As DataRow In ds1.Tables("cha").Rows
+                TextToPrint = TextToPrint & String.Format(forma, it.Item(1), it.Item(4) & " " & it.Item(12), it.Item(5), Format(Val(it.Item(11).ToString), "0.00")) & Environment.NewLine
+                TextToPrint = TextToPrint & "   GST: " & Format(Val(it.Item(9).ToString) + Val(it.Item(14).ToString), "0.00") & ",  Less: " & it.Item(10).ToString & Environment.NewLine
+                totamt = totamt + Val(it.Item(4).ToString)
+            Next
+            TextToPrint = TextToPrint & line
+
+            ' Bran values and the other charges that are set.
+            If Val(oi) <> 0 Or Val(ff) <> 0 Then
+                TextToPrint = TextToPrint & "Oil %: " & oi & ",  Premium: " & oiP & ",  Rebate: " & oiR & Environment.NewLine
+                TextToPrint = TextToPrint & "FFA %: " & ff & ",  Rebate: " & ffR & Environment.NewLine
+            End If
+            forma2 = "{0,-30} {1,10}"
+            If Val(OthAmt1) <> 0 Then TextToPrint = TextToPrint & String.Format(forma2, OthChar1, OthAmt1) & Environment.NewLine
+            If Val(OthAmt2) <> 0 Then TextToPrint = TextToPrint & String.Format(forma2, OthChar2, OthAmt2) & Environment.NewLine
+            If Val(OthAmt3) <> 0 Then TextToPrint = TextToPrint & String.Format(forma2, OthChar3, OthAmt3) & Environment.NewLine
+
+            ' Footer
+            TextToPrint = TextToPrint & "No.of Items=" & count & ",  Total Qty=" & totamt & Environment.NewLine
+            forma3 = "{0,-30} {1,10}"
+            TextToPrint = TextToPrint & String.Format(forma3, "NET AMOUNT", Format(Val(m.Item(8).ToString), "0.00")) & Environment.NewLine
+            TextToPrint = TextToPrint & "Rs." & printAmt & Environment.NewLine & line & Environment.NewLine & Environment.NewLine
+            TextToPrint = TextToPrint & "Signature".PadRight(35) & "Manager".PadRight(35) & Environment.NewLine
+
+            If MessageBox.Show(TextToPrint + Environment.NewLine + " Confirm Print Memo?", "Print", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+                pFlag = 0
+            Else
+                pFlag = 1
+            End If
+            If pFlag = 1 Then
+                PrintDocument1.PrinterSettings.PrinterName = "RP3150 STAR(U) 1"
+                ' StandardPrintController prints without the progress dialog.
+                PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
+                PrintDocument1.Print()
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Offset into TextToPrint where the next page starts; reset to 0 after the last page.
+    ''' </summary>
+    Private m_nPrintingIndex As Integer
+
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Try
+            ' A fixed-pitch font keeps the space-padded lines aligned. An empty layout size sets
+            ' no limit, so the memo is drawn whole from the top left corner.
+            Dim printFont As New Font("Courier New", 8, FontStyle.Bold)
+            Dim fmt As New StringFormat(StringFormatFlags.LineLimit)
+            Dim charsFitted As Integer
+            Dim linesFilled As Integer
+            e.Graphics.MeasureString(Mid(TextToPrint, m_nPrintingIndex + 1), printFont, New SizeF(0, 0), fmt, charsFitted, linesFilled)
+            e.Graphics.DrawString(TextToPrint.Substring(m_nPrintingIndex, charsFitted), printFont, Brushes.Black, New Rectangle(0, 0, 0, 0), fmt)
+            m_nPrintingIndex += charsFitted
+            ' Text left over goes on another page, which starts where this one stopped.
+            If m_nPrintingIndex < TextToPrint.Length Then
+                e.HasMorePages = True
+            Else
+                e.HasMorePages = False
+                m_nPrintingIndex = 0
+            End If
+        Catch ex As Exception
+            MsgBox(ex.ToString())
+        End Try
     End Sub
 End Class
