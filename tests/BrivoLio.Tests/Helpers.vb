@@ -5,8 +5,11 @@ Imports System.Reflection
 
 ''' <summary>What the tests share: a fresh database, queries on it, and forms driven as a user would.</summary>
 Public Module Helpers
-    ''' <summary>Deletes the database so that the next open makes it anew from PesticideRetail.sql.</summary>
+    ''' <summary>Closes the forms a test left open and deletes the database, so that the next open makes it anew from PesticideRetail.sql.</summary>
     Public Sub FreshDb()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
         Module1.cn.Close()
         IO.File.Delete("PesticideRetail.mdb")
         Module1.cn.Open()
@@ -23,6 +26,25 @@ Public Module Helpers
         a.Fill(ds, "t")
         Return ds.Tables("t").Rows
     End Function
+
+    Public Sub Exec(ByVal sql As String, ByVal ParamArray values() As Object)
+        Dim c As Object = Activator.CreateInstance(GetType(Module1).Assembly.GetType("System.Data.OleDb.OleDbCommand"), sql, Module1.cn)
+        For Each v In values
+            c.Parameters.AddWithValue("?", v)
+        Next
+        Module1.cn.Open()
+        Try
+            c.ExecuteNonQuery()
+        Finally
+            Module1.cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>A ledger row and its L table, as the ledger screens write them.</summary>
+    Public Sub MakeLedger(ByVal id As Integer, ByVal name As String, ByVal group As String, ByVal nature As String)
+        Exec("insert into Ledger values(?,?,?,?,'0','','','01-04-2026',0,0,'')", id, name, group, nature)
+        Exec("create table L" & id & " (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text)")
+    End Sub
 
     Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Return Rows(sql, values)(0)(0)
@@ -78,3 +100,21 @@ Public Class MsgBoxes
         timer.Dispose()
     End Sub
 End Class
+
+''' <summary>The ODBC data sources of odbc.ini, each a database file in the working folder.</summary>
+Public Module Dsns
+    ''' <summary>Makes the DSN's database anew from its .sql, then runs the given statements on it.</summary>
+    Public Sub FreshDsn(ByVal name As String, ByVal ParamArray sql() As String)
+        IO.File.Delete(name & ".db")
+        Using c As New Odbc.OdbcConnection("Dsn=" & name)
+            c.Open()
+            For Each s In IO.File.ReadAllText(name & ".sql").Split(";"c).Concat(sql)
+                If s.Trim() <> "" Then
+                    Using cmd As New Odbc.OdbcCommand(s, c)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End If
+            Next
+        End Using
+    End Sub
+End Module
