@@ -860,14 +860,15 @@ Partial Public Class SaleOthers
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
-            ' A fixed-pitch font keeps the space-padded lines aligned. An empty layout size sets
-            ' no limit, so the memo is drawn whole from the top left corner.
+            ' A fixed-pitch font keeps the space-padded lines aligned. The page takes as many
+            ' whole lines as fit inside its margins.
             Dim printFont As New Font("Courier New", 8, FontStyle.Bold)
             Dim fmt As New StringFormat(StringFormatFlags.LineLimit)
+            Dim area As RectangleF = e.MarginBounds
             Dim charsFitted As Integer
             Dim linesFilled As Integer
-            e.Graphics.MeasureString(Mid(TextToPrint, m_nPrintingIndex + 1), printFont, New SizeF(0, 0), fmt, charsFitted, linesFilled)
-            e.Graphics.DrawString(TextToPrint.Substring(m_nPrintingIndex, charsFitted), printFont, Brushes.Black, New Rectangle(0, 0, 0, 0), fmt)
+            e.Graphics.MeasureString(Mid(TextToPrint, m_nPrintingIndex + 1), printFont, area.Size, fmt, charsFitted, linesFilled)
+            e.Graphics.DrawString(TextToPrint.Substring(m_nPrintingIndex, charsFitted), printFont, Brushes.Black, area, fmt)
             m_nPrintingIndex += charsFitted
             ' Text left over goes on another page, which starts where this one stopped.
             If m_nPrintingIndex < TextToPrint.Length Then

@@ -70,6 +70,12 @@ Public Class SaleOthersTests
             Assert.Equal("400", Scalar("select NetAmount from SaleMaster").ToString)
             Assert.Equal({"1", "Cr", "Direct Sale", "Sale", "400", "0"}, Rows("select vNo, DrCr, Lname, vType, Debit, Credit from L1")(0).ItemArray.Select(Function(x) x.ToString).ToArray)
 
+            ' Print Memo shows the memo, then prints it on one page.
+            Dim pages = f.PrintDocument1.PagesPrinted
+            Click(f, "print")
+            Assert.Contains(boxes.Texts, Function(x) x.Contains("Potash") AndAlso x.Contains("Rs. Four Hundred"))
+            Assert.Equal(pages + 1, f.PrintDocument1.PagesPrinted)
+
             Click(f, "Button2")
             Assert.Equal("2", f.co.Text)
             Click(f, "totPeri")
