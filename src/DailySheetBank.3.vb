@@ -2,21 +2,8 @@ Imports System.Data.OleDb
 Partial Public Class DailySheetBank
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' The SaleMaster update runs and commits before the bank ledger is checked, so an unknown bank
-    ''' ledger still leaves the new NetAmount and Ledger on the challan.
-    ''' </summary>
     Private Sub finalS_Click(sender As Object, e As EventArgs) Handles finalS.Click
         Try
-
-            If cn.State = ConnectionState.Closed Then cn.Open()
-            st = "update SaleMaster set NetAmount=?,Ledger=? where Challan=?"
-            cmd = New OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("?", fAmt.Text)
-            cmd.Parameters.AddWithValue("?", lna3.Text)
-            cmd.Parameters.AddWithValue("?", cNo.Text)
-            cmd.ExecuteNonQuery()
-
             Dim obj As Integer = 0
             ' Each ledger has its own table named "L" plus this id, so the id is joined into the
             ' SQL text; table names cannot be passed as OLE DB parameters.
@@ -28,6 +15,14 @@ Partial Public Class DailySheetBank
                 ' closed on this path too.
                 Exit Sub
             End If
+
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "update SaleMaster set NetAmount=?,Ledger=? where Challan=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", fAmt.Text)
+            cmd.Parameters.AddWithValue("?", lna3.Text)
+            cmd.Parameters.AddWithValue("?", cNo.Text)
+            cmd.ExecuteNonQuery()
 
             Try
 
@@ -478,5 +473,396 @@ Partial Public Class DailySheetBank
         ledNa.grp.Text = "Sundry Debtors"
         ledNa.updat.Visible = False
         ledNa.Show()
+    End Sub
+
+    Private Sub bsave_1_Click(sender As Object, e As EventArgs) Handles bsave_1.Click
+
+
+        Dim dSet As DataSet
+        Dim brc As Integer
+        Dim trNo As String
+        Dim vn As Integer
+        Dim led As Integer
+        Dim thr, x As System.Exception
+        Dim saa() As String
+
+        If Blna.Text = "" Then
+            MsgBox("Bank Ledger Not Given.")
+            Return
+        End If
+        If bag.Text = "" Or qt.Text = "" Or comm.Text = "" Or cBuy.Text = "" Or cNo.Text = "" Or lna3.Text = "" Then MsgBox(" Empty Data.") : Exit Sub
+
+        st = "select * from SaleMaster where Challan=?"
+        adp = New OleDbDataAdapter(st, cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+        dSet = New DataSet
+        brc = adp.Fill(dSet, "cha")
+        ' A SaleMaster row is created only for the first item of a challan. Later items go
+        ' straight to SaleItem.
+        If brc = 0 Then saveMaster_Click(sender, e)
+
+
+        Try
+            ' saveMaster_Click closes the connection in its Finally, so it has to be reopened
+            ' before the item insert.
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "insert into SaleItem values(?,?,?,?,?,?,?,?,?,?,?,?,?,0,0,'')"
+
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", cNo.Text)
+            cmd.Parameters.AddWithValue("?", comm.Text)
+            cmd.Parameters.AddWithValue("?", bag.Text)
+            cmd.Parameters.AddWithValue("?", ckg.Text)
+            cmd.Parameters.AddWithValue("?", qt.Text)
+            cmd.Parameters.AddWithValue("?", rat.Text)
+            cmd.Parameters.AddWithValue("?", amt.Text)
+            cmd.Parameters.AddWithValue("?", CGSTrat.Text)
+            cmd.Parameters.AddWithValue("?", lessRat.Text)
+            cmd.Parameters.AddWithValue("?", CGSTamt.Text)
+            cmd.Parameters.AddWithValue("?", less.Text)
+            cmd.Parameters.AddWithValue("?", net.Text)
+            cmd.Parameters.AddWithValue("?", TyNa.Text)
+            cmd.ExecuteNonQuery()
+            ' qt.Text and bag.Text are converted to Double here, before RiceSale and GunnySale
+            ' run. Non-numeric text therefore throws into this method's Catch, not into theirs.
+            RiceSale("save", comm.Text, qt.Text)
+            GunnySale("save", "BAG", bag.Text)
+
+            st = "select max(TranNo) from  Bag"
+            adp = New OleDbDataAdapter(st, cn)
+            ds1 = New DataSet
+            r = adp.Fill(ds1, "cha")
+            vn = 0
+            If ds1.Tables("cha").Rows(0).Item(0).ToString = "" Then
+                vn = 1
+            Else
+                Dim bb As Integer
+                ' Bag TranNo is one more than the current maximum, so a maximum of 41 gives 42. An
+                ' empty Bag table returns a null maximum, whose text is "", and numbering then
+                ' starts at 1.
+                bb = ds1.Tables("cha").Rows(0).Item(0) + 1
+                vn = bb
+            End If
+            trNo = "Sale"
+            st = "INSERT INTO Bag VALUES(" & vn & ",'" & dDat.Text & "','" & trNo & "',?,?,?,?,?,?,?,'lock',0,0,'')"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", bag.Text)
+            cmd.Parameters.AddWithValue("?", vno.Text)
+            cmd.Parameters.AddWithValue("?", cBuy.Text)
+            cmd.Parameters.AddWithValue("?", crem.Text)
+            cmd.Parameters.AddWithValue("?", comm.Text)
+            cmd.Parameters.AddWithValue("?", TyNa.Text)
+            cmd.Parameters.AddWithValue("?", lna3.Text)
+            cmd.ExecuteNonQuery()
+
+            '--------------- L4 ---------------
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            led = LedgerId(comm.Text)
+            ' Leaving here keeps the SaleItem, stock and Bag rows already written. Finally still
+            ' closes the connection.
+            If led = 0 Then MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.") : Exit Sub
+            Try
+                saa = {"insert into L", led, " values(?,'", dDat.Text, "','Dr',?,'Sale Journal',0,?,?)"}
+                st = String.Concat(saa)
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vno.Text)
+                cmd.Parameters.AddWithValue("?", lna3.Text)
+                cmd.Parameters.AddWithValue("?", net.Text)
+                cmd.Parameters.AddWithValue("?", crem.Text)
+                cmd.ExecuteNonQuery()
+            Catch thr
+            End Try
+
+            '---------------------------
+            MsgBox(" Successfully Saved Data.")
+            ' The challan number is turned into a number with Val, so text that is not numeric
+            ' becomes 0.
+            st = "select  * from SaleItem where Challan=" & Val(cNo.Text)
+            showItem(st)
+            TyNa.Text = ""
+        Catch x
+            ' Every failure in this block shows this text, whatever the cause.
+            MsgBox("Challan Already Exist. Improper Data." & Environment.NewLine & x.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    Public Sub showItem(ByVal ddd As String)
+        Try
+            Dim c, qx As Double
+            Dim i As Integer
+            st = ddd
+            adp = New OleDbDataAdapter(st, cn)
+            dsDepo = New DataSet
+            dg1.DataSource = dsDepo
+            r = adp.Fill(dsDepo, "cha")
+            ' co3 shows the number of item rows loaded.
+            co3.Text = r
+            With dg1
+                .DataSource = dsDepo
+                .DataMember = "cha"
+                ' The width settings expect at least nine result columns. Column 6 keeps its
+                ' default width.
+                .Columns(0).Width = 50
+                .Columns(1).Width = 200
+                .Columns(2).Width = 50
+                .Columns(3).Width = 60
+                .Columns(4).Width = 70
+                .Columns(5).Width = 70
+                .Columns(7).Width = 70
+                .Columns(8).Width = 70
+            End With
+            c = 0 : qx = 0
+            ' After the loop the entry boxes show the last item's values. Totals sum quantity
+            ' (column 4) and net (column 11). For example, nets of 100 and 250.5 give totB =
+            ' 350.5. With no rows both totals are 0.
+            For i = 0 To r - 1
+                comm.Text = dsDepo.Tables("cha").Rows(i).Item(1).ToString
+                qt.Text = dsDepo.Tables("cha").Rows(i).Item(4).ToString
+                rat.Text = dsDepo.Tables("cha").Rows(i).Item(5).ToString
+                amt.Text = dsDepo.Tables("cha").Rows(i).Item(6).ToString
+                CGSTrat.Text = dsDepo.Tables("cha").Rows(i).Item(7).ToString
+                lessRat.Text = dsDepo.Tables("cha").Rows(i).Item(8).ToString
+                CGSTamt.Text = dsDepo.Tables("cha").Rows(i).Item(9).ToString
+                less.Text = dsDepo.Tables("cha").Rows(i).Item(10).ToString
+                TyNa.Text = dsDepo.Tables("cha").Rows(i).Item(12).ToString
+                net.Text = dsDepo.Tables("cha").Rows(i).Item(11).ToString
+                qx += dsDepo.Tables("cha").Rows(i).Item(4).ToString
+                c += dsDepo.Tables("cha").Rows(i).Item(11).ToString
+            Next
+            totB.Text = c
+            totQ.Text = qx
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        End Try
+
+    End Sub
+    ''' <summary>
+    ''' Each stock table holds at most one row per sale date. The first sale of a day inserts that
+    ''' row with Delivered = qn, and later sales add to Delivered.
+    ''' </summary>
+    Public Sub RiceSale(ByVal oper As String, ByVal chh As String, ByVal qn As Double)
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            Dim tbl As String = StockTable(chh)
+
+            If oper = "save" Then
+                st = "select * from " & tbl & " where SDate='" & dDat.Text & "'"
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                If r = 0 Then
+                    st = "insert into " & tbl & " values('" & dDat.Text & "',0,0," & qn & ",0)"
+                Else
+                    st = "update " & tbl & " set Delivered=Delivered+" & qn & "  where cdate(SDate)=cdate('" & dDat.Text & "')"
+                End If
+                cmd = New OleDbCommand(st, cn)
+                r = cmd.ExecuteNonQuery
+
+            ElseIf oper = "delete" Then
+
+                st = "select * from " & tbl & " where SDate='" & dDat.Text & "'"
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                ' Deleting when the day has no row changes nothing. Delivered is reduced only on
+                ' an existing row.
+                If r = 0 Then
+
+                Else
+                    st = "update " & tbl & " set Delivered=Delivered-" & qn & "  where cdate(SDate)=cdate('" & dDat.Text & "')"
+                    cmd = New OleDbCommand(st, cn)
+                    r = cmd.ExecuteNonQuery
+                End If
+
+            End If
+        Catch e As Exception
+            ' Any error is reported as a missing opening balance, including a rejected stock name.
+            ' The connection is left open for the caller to close.
+            MsgBox(chh & " has no Opening Balance." & Environment.NewLine & e.ToString)
+        Finally
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' This is the same daily Delivered bookkeeping as RiceSale. It is called with "BAG", so it
+    ''' works on [stockBAG].
+    ''' </summary>
+    Public Sub GunnySale(ByVal oper As String, ByVal chh As String, ByVal qn As Double)
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            Dim tbl As String = StockTable(chh)
+
+            If oper = "save" Then
+                st = "select * from " & tbl & " where SDate='" & dDat.Text & "'"
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                If r = 0 Then
+                    st = "insert into " & tbl & " values('" & dDat.Text & "',0,0," & qn & ",0)"
+                Else
+                    st = "update " & tbl & " set Delivered=Delivered+" & qn & "  where cdate(SDate)=cdate('" & dDat.Text & "')"
+                End If
+                cmd = New OleDbCommand(st, cn)
+                r = cmd.ExecuteNonQuery
+
+            ElseIf oper = "delete" Then
+
+                st = "select * from " & tbl & " where SDate='" & dDat.Text & "'"
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                If r = 0 Then
+
+                Else
+                    st = "update " & tbl & " set Delivered=Delivered-" & qn & "  where cdate(SDate)=cdate('" & dDat.Text & "')"
+                    cmd = New OleDbCommand(st, cn)
+                    r = cmd.ExecuteNonQuery
+                End If
+
+            End If
+        Catch e As Exception
+            MsgBox(chh & " has no Opening Balance." & Environment.NewLine & e.ToString)
+        Finally
+
+        End Try
+    End Sub
+    Private Shared Function StockTable(ByVal name As String) As String
+        ' A bracket inside the name would end the bracketed identifier early, so such names are
+        ' refused. For example, "Urea" becomes "[stockUrea]". Nothing also throws, and the
+        ' caller's Catch shows it.
+        If name Is Nothing OrElse name.IndexOfAny(New Char() {"["c, "]"c}) >= 0 Then Throw New ArgumentException("Invalid stock name: " & name)
+        Return "[stock" & name & "]"
+    End Function
+
+    Private Sub saveMaster_Click(sender As Object, e As EventArgs) Handles saveMaster.Click
+        ' A buyer text containing "<" is treated as an empty buyer. This exit is outside the Try,
+        ' so the connection state is left unchanged.
+        If cBuy.Text = "" Or cBuy.Text.Contains("<") Then MsgBox(" Empty Buyer Name.") : Exit Sub
+        Try
+            ' This exit is inside the Try, so Finally closes the connection.
+            If cNo.Text.Trim = "" Or cBuy.Text = "" Then MsgBox(" Empty Field Data.") : Exit Sub
+            VoucherSave()
+
+            If cn.State = ConnectionState.Closed Then cn.Open()
+
+            ' The challan date comes from the picker text. The remaining literal columns start as
+            ' empty strings or zero.
+            st = "INSERT INTO SaleMaster VALUES(?,'" & dDat.Text & "',?,'',?,?,?,0,0,'',?,'',0,0,0,0,0,'',0,'',0)"
+
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", cNo.Text)
+            cmd.Parameters.AddWithValue("?", cBuy.Text.Trim)
+            cmd.Parameters.AddWithValue("?", tno.Text.Trim)
+            cmd.Parameters.AddWithValue("?", crem.Text)
+            cmd.Parameters.AddWithValue("?", vno.Text)
+            cmd.Parameters.AddWithValue("?", lna3.Text)
+            cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Delete Memo: undoes what Save Memo and Save Item wrote for the challan in cNo. Its date,
+    ''' voucher and cash/bank ledger are read from the SaleMaster row; the stock is reversed on
+    ''' that date, as RiceSale and GunnySale work on dDat.
+    ''' </summary>
+    Private Sub cDELETE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cDELETE.Click
+        If MessageBox.Show(" Confirm Delete Cash Memo? Master and Item data will be deleted permanently.",
+                               "Delete", MessageBoxButtons.YesNo,
+                            MessageBoxIcon.Question,
+                            MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+            Exit Sub
+        End If
+        Try
+            st = "select * from SaleMaster where Challan=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+            Dim dm As New DataSet
+            If adp.Fill(dm, "cha") = 0 Then
+                MsgBox(" Invalid Challan Code.")
+                Exit Sub
+            End If
+            Dim vn As String = dm.Tables("cha").Rows(0).Item(6).ToString
+            dDat.Value = CDate(dm.Tables("cha").Rows(0).Item(1))
+            If cn.State = ConnectionState.Closed Then cn.Open()
+
+            st = "select * from SaleItem where Challan=?"
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+            Dim di As New DataSet
+            adp.Fill(di, "cha")
+            ' Each item posted its commodity's ledger row under the memo's voucher and took its
+            ' quantity and bags off the day's stock.
+            For Each row As DataRow In di.Tables("cha").Rows
+                st = "delete from L" & LedgerId(row.Item(1).ToString) & " where vNo=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vn)
+                cmd.ExecuteNonQuery()
+                RiceSale("delete", row.Item(1).ToString, row.Item(4))
+                GunnySale("delete", "BAG", row.Item(2))
+            Next
+
+            For Each st In {"delete from SaleItem where Challan=?", "delete from SaleMaster where Challan=?"}
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", cNo.Text)
+                cmd.ExecuteNonQuery()
+            Next
+            For Each st In {"delete from Bag where VNo=?", "delete from L" & LedgerId(dm.Tables("cha").Rows(0).Item(10).ToString) & " where vNo=?", "delete from Voucher where vNo=?"}
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vn)
+                cmd.ExecuteNonQuery()
+            Next
+            MsgBox(" Successfully Delete Challan.")
+            new_inv_Click(sender, e)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Delete Item: undoes what Save Item wrote for the item picked in dg1: its SaleItem row, its
+    ''' quantity and bags on the day's stock, its Bag row and its commodity-ledger row.
+    ''' </summary>
+    Private Sub delete_item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles delete_item.Click
+        Try
+            If cn.State = ConnectionState.Closed Then cn.Open()
+            st = "delete from SaleItem where Challan=? and Commodity=? and BrandName=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", cNo.Text)
+            cmd.Parameters.AddWithValue("?", comm.Text)
+            cmd.Parameters.AddWithValue("?", TyNa.Text)
+            If cmd.ExecuteNonQuery() = 0 Then
+                MsgBox("Selection is wrong. Click on the item.")
+                Exit Sub
+            End If
+            RiceSale("delete", comm.Text, qt.Text)
+            GunnySale("delete", "BAG", bag.Text)
+
+            st = "delete from Bag where VNo=? and Commodity=? and BrandName=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", vno.Text)
+            cmd.Parameters.AddWithValue("?", comm.Text)
+            cmd.Parameters.AddWithValue("?", TyNa.Text)
+            cmd.ExecuteNonQuery()
+            st = "delete from L" & LedgerId(comm.Text) & " where vNo=?"
+            cmd = New OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", vno.Text)
+            cmd.ExecuteNonQuery()
+            MsgBox(" Successfully Deleted.")
+            st = "select  * from SaleItem where Challan=" & Val(cNo.Text)
+            showItem(st)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+        Finally
+            cn.Close()
+        End Try
     End Sub
 End Class
