@@ -8,6 +8,7 @@ CREATE TABLE DepositsMaster (AssetName Text, AssetNo Text, vNo number, Amount nu
 CREATE TABLE Commo (Commodity Text, Rate number, OpeningQty number, OpenDate Text, Unit Text, HSN Text);
 CREATE TABLE stockBAG (SDate Text, Opening number, Production number, Delivered number, Closing number);
 CREATE TABLE stockPrint (SDate Text, Opening number, Production number, Total number, Delivered number, Closing number, Remark Text, Period Text, Commodity Text);
+CREATE TABLE SalePrintKey (Challan number, FromDate Text, ToDate Text);
 CREATE TABLE CommoStockTemp (Commodity Text, SDate Text, Opening number, Production number, Total number, Delivered number, Other number, Closing number, FromDate Text, ToDate Text, Received number, ReceiptRefs Text, Opn number, Remark Text);
 CREATE TABLE ReceiveQty (RefNo Text, ToRetailCommodity Text, TDate Text, FromCommodity Text, Bags number, KgPerBag number, Remark Text, Qty number);
 CREATE TABLE Bag (TranNo number, TranDate Text, TranType Text, Bags number, VNo number, Party Text, Remark Text, Commodity Text, BrandName Text, Ledger Text, PayMode Text, Rate number, Amount number, Extra Text);
@@ -92,6 +93,8 @@ INSERT INTO Ledger VALUES (45, 'Panchyat Tax', 'Indirect Expenses', 'Expenses', 
 INSERT INTO Ledger VALUES (46, 'Insurance Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (47, 'Pollution Expenses', 'Indirect Expenses', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
 INSERT INTO Ledger VALUES (48, 'Purchase', 'Purchase Accounts', 'Expenses', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (49, 'Direct Sale', 'Sundry Debtors', 'Assets', '0', '', '', '01-04-2025', 0, 0, '');
+INSERT INTO Ledger VALUES (50, 'Direct Purchase', 'Sundry Creditors', 'Liabilities', '0', '', '', '01-04-2025', 0, 0, '');
 CREATE TABLE L1 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L2 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L3 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
@@ -140,3 +143,5 @@ CREATE TABLE L45 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vTy
 CREATE TABLE L46 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L47 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
 CREATE TABLE L48 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
+CREATE TABLE L49 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);
+CREATE TABLE L50 (vNo number primary key, vDate Text, DrCr Text, Lname Text, vType Text, Debit number, Credit number, Remark Text);

@@ -712,22 +712,16 @@ Partial Public Class SaleOthers
 
     ''' <summary>
     ''' RepotPRINT runs stPrint as it stands, so the memo (cNo) and the period (dp1 to dp2) to print
-    ''' are kept in the scratch table SalePrintKey, made on first use, which stPrint joins.
+    ''' are kept in the scratch table SalePrintKey, which stPrint joins.
     ''' </summary>
     Sub SalePrint(ByVal ty As String, ByVal byChallan As Boolean)
         Try
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
             End If
-            Try
-                st = "delete from SalePrintKey"
-                cmd = New OleDbCommand(st, cn)
-                cmd.ExecuteNonQuery()
-            Catch ex As Exception
-                st = "CREATE TABLE SalePrintKey (Challan number,FromDate Text,ToDate Text)"
-                cmd = New OleDbCommand(st, cn)
-                cmd.ExecuteNonQuery()
-            End Try
+            st = "delete from SalePrintKey"
+            cmd = New OleDbCommand(st, cn)
+            cmd.ExecuteNonQuery()
             st = "insert into SalePrintKey values(?,?,?)"
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", Val(cNo.Text))

@@ -19,14 +19,14 @@ Public Class PLBSTests
     ''' 400 + 4 (quavivia) + 6 (RationAddi's dealer memos), closing stock 30 + 2.
     ''' </summary>
     Private Shared Sub Books()
-        ' The P&L has four slots for other direct expenses: keep one of the seeded ledgers.
+        ' Of the seeded direct expenses only Mill Expenses stays, so the P&L's slots read simply.
         Exec("delete from Ledger where gName='Direct Expenses' and IDno<>8")
         Post(48, 1, 300, 0)
         Post(48, 2, 200, 0)
         Post(8, 3, 70, 0)                   ' Mill Expenses
         Post(3, 4, 0, 50)                   ' Purchase Return
-        MakeLedger(49, "Commission", "Direct Incomes", "")
-        Post(49, 5, 0, 30)
+        MakeLedger(60, "Commission", "Direct Incomes", "")
+        Post(60, 5, 0, 30)
         Post(6, 6, 20, 0)                   ' Internet Expenses
         Post(4, 7, 0, 15)                   ' Weigh Bridge
         FreshDsn("quavivia", "insert into Commo values('Rice',10,5)", "insert into MemoMaster values(1,'K')",
@@ -79,8 +79,8 @@ Public Class PLBSTests
 
     <Fact>
     Public Sub BalanceSheetSavesResetsAndRemoves()
-        MakeLedger(50, "Term Loan", "Secured Loans", "")
-        Post(50, 1, 100, 1100)
+        MakeLedger(61, "Term Loan", "Secured Loans", "")
+        Post(61, 1, 100, 1100)
         Using boxes As New MsgBoxes
             Dim f = Open(Of BSdisplay)()
             f.lAc.SelectedItem = "Term Loan"
