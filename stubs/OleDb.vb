@@ -86,9 +86,6 @@ Namespace Global.System.Data.OleDb
         Public Property Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
-        Public Sub New()
-        End Sub
-
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
             CommandText = sql
             Me.Connection = connection
