@@ -134,9 +134,9 @@ Partial Public Class BSdisplay
             Dim ds2 As DataSet = New DataSet
             Dim r2 As Integer = adp.Fill(ds2, "cha")
             ' Expense and income ledgers are paired by position in name order, one PLToByItem row
-            ' per pair. The loop runs over the expense count only. When income rows run out,
+            ' per pair. The loop runs over the larger count. When one side's rows run out,
             ' Rows(i) throws and that side is left blank with zero.
-            For i = 0 To r - 1
+            For i = 0 To Math.Max(r, r2) - 1
 
                 Dim c4 As Integer = 0
                 Dim sec, ssc As String
@@ -162,7 +162,7 @@ Partial Public Class BSdisplay
                     End If
 
                 Catch ex As Exception
-                    MsgBox(ex.ToString)
+                    If i < r Then MsgBox(ex.ToString)
 
 
                 End Try

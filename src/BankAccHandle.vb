@@ -446,6 +446,15 @@ Public Class BankAccHandle
             End Try
 
             Try
+                st = "delete from Ledger where IDno=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("@IDno", Integer.Parse(idno.Text))
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+
+            End Try
+
+            Try
                 st = "drop table L" & Integer.Parse(idno.Text)
                 cmd = New OleDbCommand(st, cn)
                 cmd.ExecuteNonQuery()

@@ -451,6 +451,14 @@ a:
             Catch ex As Exception
 
             End Try
+            Try
+                st = "delete from DepositsItem where VNo=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vno.Text)
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+
+            End Try
             ' recFrom and lna must still name the two ledgers of the selected voucher. A grid
             ' click sets recFrom from the row's counter-ledger column.
             cd = LedgerId(recFrom.Text)

@@ -214,9 +214,12 @@ Partial Public Class CommonExp
                         cmd.ExecuteNonQuery()
                         ' The loan row above keeps the original loan ledger name, and from here on
                         ' lna names "Loan Interest", so the paired postings below and the Deposits
-                        ' check go to that ledger instead.
+                        ' check go to that ledger instead. Picking it refills dAmt, so the amount
+                        ' given is put back.
+                        Dim amt As String = dAmt.Text
                         lna.Text = "Loan Interest"
                         lnagrp.Text = "Indirect Expenses"
+                        dAmt.Text = amt
                         i = LedgerId(lna.Text)
                     End If
                 Catch ex As Exception

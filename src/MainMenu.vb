@@ -284,12 +284,13 @@ Public Class MainMenu
         com.CommonExp_Load(sender, e)
         com.Text = "Loan Installment & Loan Interest"
         com.ti.Text = "Loan Installment && Loan Interest"
-        ' Hides every payment choice except the ones left visible, and the loan panel replaces the
-        ' usual ledger entry.
+        ' Hides the payment choices with rd22 checked for the preset transfer, and the loan panel
+        ' replaces the usual ledger entry.
         com.dche.Text = "Transfer"
         com.rd11.Visible = False
         com.rd22.Visible = False
         com.rd33.Visible = False
+        com.rd22.Checked = True
         com.rdBank.Visible = False
         com.rdOD.Visible = False
         com.loan.Visible = True

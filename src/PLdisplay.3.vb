@@ -119,7 +119,7 @@ Partial Public Class PLdisplay
             adp = New OleDbDataAdapter(st, cn)
             dsInco = New DataSet()
             Dim rInco As Integer = adp.Fill(dsInco, "cha")
-            For ll As Integer = 0 To (r - 1)
+            For ll As Integer = 0 To Math.Max(r, rInco) - 1
                 Dim ldgNoexp As Integer = 0
                 Dim ldgNameDebt As String = ""
                 Dim tamtdrexp As Double = 0
@@ -136,7 +136,7 @@ Partial Public Class PLdisplay
                         tamtdrexp = Val(ds.Tables("cha").Rows(0).Item(0).ToString)
                     End If
                 Catch ex As Exception
-                    MsgBox(ex.ToString)
+                    If ll < r Then MsgBox(ex.ToString)
                 End Try
                 Dim ldgNoinco As Integer = 0
                 Dim ldgNamecredt As String = ""
@@ -157,9 +157,8 @@ Partial Public Class PLdisplay
 
                 End Try
                 ' Expense and income ledgers are paired by position: the ll-th expense and the
-                ' ll-th income share one PLToByItem row. The loop runs once for each expense
-                ' ledger. When the income list is shorter, Rows(ll) throws, the empty Catch
-                ' swallows it, and the credit side stays 0.
+                ' ll-th income share one PLToByItem row. The loop runs over the longer list. On the
+                ' shorter side Rows(ll) throws, the Catch passes it over, and that side stays 0.
                 If tamtdrexp <> 0 And tamtcrinco <> 0 Then
                     st = "Insert into PLToByItem values(1,?," & tamtdrexp & ",?," & tamtcrinco & ")"
                 ElseIf tamtdrexp = 0 And tamtcrinco <> 0 Then

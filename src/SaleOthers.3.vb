@@ -154,7 +154,7 @@ Partial Public Class SaleOthers
 
             End If
 
-            foil.Text = ds.Tables("cha").Rows(0).Item(12).ToString
+            oil.Text = ds.Tables("cha").Rows(0).Item(12).ToString
             ffa.Text = ds.Tables("cha").Rows(0).Item(13).ToString
 
             oilP.Text = ds.Tables("cha").Rows(0).Item(14).ToString

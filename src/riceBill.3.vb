@@ -150,7 +150,7 @@ Partial Public Class riceBill
                 bdat.Text = ds.Tables("cha").Rows(0)(2).ToString
                 cBuy.Text = ds.Tables("cha").Rows(0)(3).ToString
                 cBuyAdd.Text = ds.Tables("cha").Rows(0)(4).ToString
-                brem.Text = ds.Tables("cha").Rows(0)(5).ToString
+                cShipAdd.Text = ds.Tables("cha").Rows(0)(5).ToString
                 bvatno.Text = ds.Tables("cha").Rows(0)(6).ToString
                 ' Challan numbers carry the same busi prefix as bills, so the first four
                 ' characters are dropped here too.
@@ -163,8 +163,7 @@ Partial Public Class riceBill
                 ttax.Text = Format(Val(ds.Tables("cha").Rows(0)(12).ToString), "0.00")
                 gtot.Text = ds.Tables("cha").Rows(0)(13).ToString
                 inw.Text = ds.Tables("cha").Rows(0)(14).ToString
-                ' Column 16 replaces the remark set from column 5 above, so column 16 is what the
-                ' screen shows.
+                ' Column 16 holds the remark.
                 brem.Text = ds.Tables("cha").Rows(0)(16).ToString
 
                 st = "select  * from BillItem where BILL_NO=" & CDbl(busi.Text) * 10000 + CDbl(bno.Text)
@@ -300,7 +299,7 @@ Partial Public Class riceBill
             r = adp.Fill(ds1, "cha")
             If r <> 0 Then
                 crat.Text = ds1.Tables("cha").Rows(0)(1).ToString
-                hsn.Text = ds1.Tables("cha").Rows(0)(4).ToString
+                hsn.Text = ds1.Tables("cha").Rows(0)(5).ToString
             End If
 
         Catch ex As Exception

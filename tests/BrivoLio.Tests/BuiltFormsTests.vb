@@ -93,7 +93,7 @@ Public Class BuiltFormsTests
             Assert.Equal({"State Bank-OD, 1234 Book", "2000", "1500", "Available Balance=51500"}, {rp("HeadLedger"), CStr(rp("OpenDebit")), CStr(rp("CloseCredit")), rp("Remark")})
             Click(f, "dele")
             f.Close()
-            Assert.Equal(0, Rows("select * from BankMaster").Count + Rows("select * from L1").Count)
+            Assert.Equal(0, Rows("select * from BankMaster").Count + Rows("select * from L1").Count + Rows("select * from Ledger where IDno=?", id).Count)
             Assert.ThrowsAny(Of Exception)(Function() Rows("select * from L" & id))
         End Using
     End Sub
@@ -221,12 +221,18 @@ Public Class BuiltFormsTests
             Click(f, "save")
             Click(f, "showDepre")
             Assert.Equal("1", f.co.Text)
-            f.Close()
             Assert.Equal("", boxes.All)
+            Dim d = Rows("select * from DepositsItem")(0)
+            Assert.Equal({"Fixed Deposit", "FD-1", "1", "800"}, {d(0), d(1), CStr(d(2)), CStr(d(4))})
+            Assert.Equal("800", CStr(Scalar("select Credit from L101")))
+            ' Deleting the voucher takes its DepositsItem row with it.
+            Click(f, "disp")
+            Run(f, "dg1_CellClick", New DataGridViewCellEventArgs(0, 0))
+            Click(f, "dele")
+            Assert.EndsWith("Successfully Deleted.", boxes.All)
+            f.Close()
         End Using
-        Dim d = Rows("select * from DepositsItem")(0)
-        Assert.Equal({"Fixed Deposit", "FD-1", "1", "800"}, {d(0), d(1), CStr(d(2)), CStr(d(4))})
-        Assert.Equal("800", CStr(Scalar("select Credit from L101")))
+        Assert.Equal(0, Rows("select * from DepositsItem").Count + Rows("select * from L101").Count + Rows("select * from Voucher").Count)
     End Sub
 
     <Fact>

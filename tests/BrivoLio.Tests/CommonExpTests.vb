@@ -78,6 +78,39 @@ Public Class CommonExpTests
     End Sub
 
     <Fact>
+    Public Sub LoanInterestFromTheMainMenuPostsTheAmountGiven()
+        Using boxes As New MsgBoxes
+            MakeLedger(60, "Bank Loan", "Loan", "Liabilities")
+            Dim b = Open(Of BankAccHandle)()
+            b.bna.Text = "State Bank"
+            b.bacno.Text = "1234"
+            b.rd2.Checked = True
+            b.toBal.Text = "10000"
+            Click(b, "Save")
+            b.Close()
+            Dim menu As New MainMenu
+            Raise(menu, "Button30_Click")
+            Dim f = Application.OpenForms.OfType(Of CommonExp)().Single()
+            f.rdInt.PerformClick()
+            ' Clicking the ledger box reloads it with every ledger, "Loan Interest" among them.
+            Raise(f, "payTo_Click")
+            f.lna.SelectedItem = "Bank Loan"
+            f.dAmt.Text = "2500"
+            Raise(f, "toBan_Click")
+            f.toBan.SelectedIndex = 0
+            f.toAcno.SelectedIndex = 0
+            Click(f, "save")
+            Assert.Equal("Bank Successfully Created", boxes.All)
+            Assert.Equal("Bank Loan|2500", String.Join("|", Rows("select LoanLedger, Amount from LoanInterestItem")(0).ItemArray))
+            Dim bank = Scalar("select IdNo from BankMaster")
+            Assert.Equal("2500|0", String.Join("|", Rows("select Debit, Credit from L40 where vNo=?", f.vno.Text)(0).ItemArray))
+            Assert.Equal("0|2500", String.Join("|", Rows("select Debit, Credit from L" & bank & " where vNo=?", f.vno.Text)(0).ItemArray))
+            f.Close()
+            menu.Dispose()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SalaryVoucherShowsInSalaryReport()
         Using boxes As New MsgBoxes
             Module1.cn.Open()

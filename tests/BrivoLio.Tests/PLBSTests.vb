@@ -29,6 +29,9 @@ Public Class PLBSTests
         Post(60, 5, 0, 30)
         Post(6, 6, 20, 0)                   ' Internet Expenses
         Post(4, 7, 0, 15)                   ' Weigh Bridge
+        ' One indirect expense against two indirect incomes: the second income still gets its row.
+        Exec("delete from Ledger where gName='Indirect Expenses' and IDno<>6")
+        Post(15, 8, 0, 10)                  ' Cash Discount Receive
         FreshDsn("quavivia", "insert into Commo values('Rice',10,5)", "insert into MemoMaster values(1,'K')",
                  "insert into MemoItem values(1,4,25)", "insert into dealer values('K')", "insert into RateDealer values('K',1,0,0)",
                  "insert into DoMaster values('D1','G1')", "insert into DoQtyLifted values('D1',100)",
@@ -46,7 +49,7 @@ Public Class PLBSTests
         Assert.Equal("Sales|120|Purchase Return|50|Closing Stock|32|Commission|30|",
                      J(m, "by1", "by1amt", "by2", "by2amt", "by3", "by3amt", "by4", "by4amt", "by5"))
         Dim items = Rows("select * from PLToByItem order by toLeg")
-        Assert.Equal("|0|Weigh Bridge|15 Internet Expenses|20||0", J(items(0), 1, 2, 3, 4) & " " & J(items(1), 1, 2, 3, 4))
+        Assert.Equal("|0|Weigh Bridge|15 Internet Expenses|20|Cash Discount Receive|10", J(items(0), 1, 2, 3, 4) & " " & J(items(1), 1, 2, 3, 4))
         Assert.Equal(2L, Scalar("select count(*) from PLpint where to2amt=500 and by1amt=120"))
         Assert.Equal("PL", Module1.Type)
         Assert.Contains(Application.OpenForms.Cast(Of Form), Function(x) TypeOf x Is RepotPRINT)

@@ -85,6 +85,22 @@ Public Class PurchaseRiceTests
     End Sub
 
     <Fact>
+    Public Sub CashMemoFinalizePostsToCash()
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of PurchaseRice)()
+            ' The seller list is opened first, so that "Direct Purchase" is one of its items.
+            Raise(f, "cBuy_Click")
+            f.rd11.PerformClick()
+            Click(f, "saveMaster")
+            AddItem(f, "Rice", "20", "2000")
+            Click(f, "finalS")
+            Assert.Equal(New Object() {"Direct Purchase", 0.0, 22000.0}, Rows("select Lname,Debit,Credit from L1")(0).ItemArray)
+            Assert.Equal(0, Ledger("Direct Purchase").Count)
+            Assert.DoesNotContain("Exception", boxes.All)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MemoListAndReportsShowTheMemo()
         Using boxes As New MsgBoxes
             Dim f = MemoWithTwoItems()

@@ -49,7 +49,7 @@ Public Class RiceBillTests
             Assert.Equal("Food Corporation", m(0)("BuyerName"))
             ' 15 Qtl at 2000 and 5% + 5% GST.
             Assert.Equal(33000.0, m(0)("NetAmt"))
-            Assert.Equal(New Object() {"Rice", 10.0, 20000.0, 22000.0}, Rows("select Commodity,Qty,Taxable,Net from BillItem order by Commodity desc")(0).ItemArray)
+            Assert.Equal(New Object() {"Rice", "1006", 10.0, 20000.0, 22000.0}, Rows("select Commodity,HSN,Qty,Taxable,Net from BillItem order by Commodity desc")(0).ItemArray)
             Assert.Equal(2, Rows("select * from BillItem").Count)
             Assert.Equal(10.0, Delivered("Rice"))
             Assert.Equal(5.0, Delivered("Broken"))
@@ -80,6 +80,7 @@ Public Class RiceBillTests
         Using boxes As New MsgBoxes
             Dim f = BillWithTwoItems(boxes)
             f.tno.Text = "WB 11 1234"
+            f.cShipAdd.Text = "Godown 2"
             Click(f, "updat")
             Click(f, "lrefresh")
             Click(f, "lshow")
@@ -89,11 +90,16 @@ Public Class RiceBillTests
             Assert.Equal({"0001"}, f.bno.Items.Cast(Of Object).Select(Function(i) i.ToString))
             f.GetType().GetMethod("tno_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f.tno, EventArgs.Empty})
             Assert.Equal({"WB 11 1234"}, f.tno.Items.Cast(Of Object).Select(Function(i) i.ToString))
+            f.cShipAdd.Text = "Depot 9"
             f.bno.Text = "0001"
+            Assert.Equal("Godown 2", f.cShipAdd.Text)
             Click(f, "bPrint")
             Dim p = Application.OpenForms.OfType(Of RepotPRINT).Single()
             Assert.Equal(New Object() {"Rice", "Broken"}, pds.Tables("INV").Rows.Cast(Of DataRow).Select(Function(row) row("Commodity")).ToArray())
             p.Close()
+            ' An item added to the bill shown takes its stock too.
+            SaveItem(f, "Rice", "3")
+            Assert.Equal(13.0, Delivered("Rice"))
             f.Close()
             Assert.DoesNotContain("Exception", boxes.All)
         End Using

@@ -70,6 +70,14 @@ Public Class SaleOthersTests
             Assert.Equal("400", Scalar("select NetAmount from SaleMaster").ToString)
             Assert.Equal({"1", "Cr", "Direct Sale", "Sale", "400", "0"}, Rows("select vNo, DrCr, Lname, vType, Debit, Credit from L1")(0).ItemArray.Select(Function(x) x.ToString).ToArray)
 
+            ' Update Bran stores the final oil %; reopening the memo loads it back as the final oil.
+            f.foil.Text = "24"
+            Click(f, "UpdateBran")
+            Run(f, "cNo_Click")
+            f.cNo.SelectedItem = "1"
+            Click(f, "UpdateBran")
+            Assert.Equal("23.5", Scalar("select Oil from SaleMaster").ToString)
+
             ' Print Memo shows the memo, then prints it on one page.
             Dim pages = f.PrintDocument1.PagesPrinted
             Click(f, "print")
