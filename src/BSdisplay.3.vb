@@ -92,7 +92,7 @@ Partial Public Class BSdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", lAc.Text)
             ' CDbl throws on blank or non-numeric text; the catch below then leaves the insert
-            ' undone with no message.
+            ' undone and reports the error.
             cmd.Parameters.AddWithValue("@Amount", CDbl(lAmt.Text))
             cmd.ExecuteNonQuery()
 
@@ -107,7 +107,7 @@ Partial Public Class BSdisplay
             dg2.DataMember = "cha"
 
         Catch ex As Exception
-
+            MsgBox("Entry not saved." & ex.ToString)
         Finally
             ' Closing in Finally releases the shared connection even when the insert or the fill
             ' fails.
@@ -139,7 +139,7 @@ Partial Public Class BSdisplay
             dg3.DataMember = "cha"
 
         Catch ex As Exception
-
+            MsgBox("Entry not saved." & ex.ToString)
         Finally
             cn.Close()
         End Try
@@ -168,7 +168,7 @@ Partial Public Class BSdisplay
             dg4.DataMember = "cha"
 
         Catch ex As Exception
-
+            MsgBox("Entry not saved." & ex.ToString)
         Finally
             cn.Close()
         End Try
@@ -197,7 +197,7 @@ Partial Public Class BSdisplay
             dg5.DataMember = "cha"
 
         Catch ex As Exception
-
+            MsgBox("Entry not saved." & ex.ToString)
         Finally
             cn.Close()
         End Try
@@ -214,6 +214,13 @@ Partial Public Class BSdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", lAc.Text)
             cmd.ExecuteNonQuery()
+
+            st = "select * from BSLoan"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            Dim dsi As New DataSet
+            r = adp.Fill(dsi, "cha")
+            dg2.DataSource = dsi
+            dg2.DataMember = "cha"
         Catch ex As Exception
 
         Finally
@@ -234,6 +241,13 @@ Partial Public Class BSdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", OutAc.Text)
             cmd.ExecuteNonQuery()
+
+            st = "select * from BSLiability"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            Dim dsi As New DataSet
+            r = adp.Fill(dsi, "cha")
+            dg3.DataSource = dsi
+            dg3.DataMember = "cha"
         Catch ex As Exception
 
         Finally
@@ -252,6 +266,13 @@ Partial Public Class BSdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", SecAc.Text)
             cmd.ExecuteNonQuery()
+
+            st = "select * from BSSecurity"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            Dim dsi As New DataSet
+            r = adp.Fill(dsi, "cha")
+            dg4.DataSource = dsi
+            dg4.DataMember = "cha"
         Catch ex As Exception
 
         Finally
@@ -270,6 +291,13 @@ Partial Public Class BSdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", BankAc.Text)
             cmd.ExecuteNonQuery()
+
+            st = "select * from BSBank"
+            adp = New OleDb.OleDbDataAdapter(st, cn)
+            Dim dsi As New DataSet
+            r = adp.Fill(dsi, "cha")
+            dg5.DataSource = dsi
+            dg5.DataMember = "cha"
         Catch ex As Exception
 
         Finally
@@ -350,7 +378,7 @@ Partial Public Class BSdisplay
                 cmd.Parameters.AddWithValue("@Amount", CDbl(cha))
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MsgBox("Entry not restored." & ex.ToString)
             End Try
         Next
         i = 0
@@ -368,7 +396,7 @@ Partial Public Class BSdisplay
                 cmd.Parameters.AddWithValue("@Amount", CDbl(cha))
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MsgBox("Entry not restored." & ex.ToString)
             End Try
         Next
         i = 0
@@ -386,7 +414,7 @@ Partial Public Class BSdisplay
                 cmd.Parameters.AddWithValue("@Amount", CDbl(cha))
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MsgBox("Entry not restored." & ex.ToString)
             End Try
         Next
 
@@ -405,7 +433,7 @@ Partial Public Class BSdisplay
                 cmd.Parameters.AddWithValue("@Amount", CDbl(cha))
                 cmd.ExecuteNonQuery()
             Catch ex As Exception
-
+                MsgBox("Entry not restored." & ex.ToString)
             End Try
         Next
 
