@@ -66,6 +66,7 @@ Public Class BankBook
             leg.Text = toBan.Text & "-C/A, " & toAcno.Text
         Else
             MsgBox("A/C Type Not Given.")
+            leg.Text = ""
         End If
 
         calBalance(leg.Text)
@@ -294,6 +295,13 @@ Public Class BankBook
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & opDr & ",OpenCredit=0"
                     ElseIf opCr = 0 And opDr = 0 Then
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='',OpenDebit=0,OpenCredit=0"
+                    Else
+                        Dim opNet As Double = opDr - opCr
+                        If opNet > 0.0 Then
+                            st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & opNet & ",OpenCredit=0"
+                        Else
+                            st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(opNet)
+                        End If
                     End If
                     cmd = New OleDb.OleDbCommand(st, cn)
                     cmd.ExecuteNonQuery()
