@@ -158,6 +158,10 @@ Public Class CashBook
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & cl & ",OpenCredit=0"
                     ElseIf co = 0 And cl = 0 Then
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='',OpenDebit=0,OpenCredit=0"
+                    ElseIf cl - co > 0 Then
+                        st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & (cl - co) & ",OpenCredit=0"
+                    Else
+                        st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(cl - co)
                     End If
                     cmd = New OleDbCommand(st, cn)
                     cmd.ExecuteNonQuery()
