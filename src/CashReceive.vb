@@ -1,6 +1,7 @@
 Imports System.Data.OleDb
 Public Class CashReceive
     Public tnOut As Integer = 0
+    Private tran As OleDbTransaction = Nothing
     Private Sub CashReceive_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
 
@@ -25,6 +26,7 @@ Public Class CashReceive
         Try
             Dim st As String = "select max(vNo) from Voucher"
             adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Transaction = tran
             Dim ds As New DataSet
             r = adp.Fill(ds, "cha")
             ' An empty Voucher table gives a null max, which reads as "". Numbering then starts at
@@ -48,6 +50,7 @@ Public Class CashReceive
             st = "select * from Ledger  where Lname=?"
             adp = New OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("?", ln)
+            adp.SelectCommand.Transaction = tran
             Dim ds As New DataSet
             r = adp.Fill(ds, "cha")
             ' A fill of zero rows, or an error, makes this return 0. Callers read 0 as an unknown
@@ -77,12 +80,13 @@ Public Class CashReceive
 
             st = "insert into Voucher values(?,?)"
             cmd = New OleDbCommand(st, cn)
+            cmd.Transaction = tran
             cmd.Parameters.AddWithValue("?", vno.Text)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         Finally
         End Try
 
@@ -92,18 +96,20 @@ Public Class CashReceive
     Private Sub recFrom_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles recFrom.Click
         Try
 
-            st = "select * from Ledger order by 2"
-            adp = New OleDbDataAdapter(st, cn)
-            ds1 = New DataSet
-            r = adp.Fill(ds1, "cha")
-            recFrom.Items.Clear()
-
             Dim i As Integer
-            For i = 0 To r - 1
-                recFrom.Items.Add(ds1.Tables("cha").Rows(i).Item(1).ToString)
+            If Not (rd11.Checked Or rd22.Checked) Then
+                st = "select * from Ledger order by 2"
+                adp = New OleDbDataAdapter(st, cn)
+                ds1 = New DataSet
+                r = adp.Fill(ds1, "cha")
+                recFrom.Items.Clear()
+
+                For i = 0 To r - 1
+                    recFrom.Items.Add(ds1.Tables("cha").Rows(i).Item(1).ToString)
 
 
-            Next
+                Next
+            End If
 
             st = "select distinct gName from Ledger order by 1"
             adp = New OleDbDataAdapter(st, cn)
@@ -214,6 +220,7 @@ Public Class CashReceive
 
 
             If cn.State = ConnectionState.Closed Then cn.Open()
+            tran = cn.BeginTransaction()
 
 
             ' This must run before both inserts. It writes the Voucher row and sets vno.Text,
@@ -225,6 +232,7 @@ Public Class CashReceive
             ' the amount sits at index 5, which dispVoucher totals as debit.
             st = "insert into L" + id.ToString + " values(?,?,'Cr',?,'Receipt',?,0,?)"
             cmd = New OleDbCommand(st, cn)
+            cmd.Transaction = tran
             cmd.Parameters.AddWithValue("?", vno.Text)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", recFrom.Text)
@@ -237,12 +245,15 @@ Public Class CashReceive
             ' relies on to remove them together.
             st = "insert into L" + id.ToString + " values(?,?,'Dr',?,'Receipt',0,?,?)"
             cmd = New OleDbCommand(st, cn)
+            cmd.Transaction = tran
             cmd.Parameters.AddWithValue("?", vno.Text)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", lna.Text)
             cmd.Parameters.AddWithValue("?", dAmt.Text)
             cmd.Parameters.AddWithValue("?", rema.Text)
             cmd.ExecuteNonQuery()
+            tran.Commit()
+            tran = Nothing
 
             '-----Display
             id = LedgerId(lna.Text)
@@ -252,8 +263,10 @@ Public Class CashReceive
             dAmt.Text = ""
 
         Catch ex As Exception
+            If tran IsNot Nothing Then tran.Rollback()
             MsgBox(ex.ToString)
         Finally
+            tran = Nothing
             ' The connection is closed even after an early error. The fills in dispVoucher open
             ' and close it on their own.
             cn.Close()

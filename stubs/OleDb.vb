@@ -12,6 +12,7 @@ Namespace Global.System.Data.OleDb
         Inherits Component
 
         Friend Sqlite As SqliteConnection
+        Friend Pending As OleDbTransaction
         Public Property ConnectionString As String
 
         Shared Sub New()
@@ -47,7 +48,13 @@ Namespace Global.System.Data.OleDb
             If Sqlite Is Nothing Then Return
             Sqlite.Dispose()
             Sqlite = Nothing
+            Pending = Nothing
         End Sub
+
+        Public Function BeginTransaction() As OleDbTransaction
+            Pending = New OleDbTransaction(Me)
+            Return Pending
+        End Function
 
         Private Sub Run(ByVal sql As String)
             Using c As New SqliteCommand(Jet.Translate(sql), Sqlite)
@@ -70,6 +77,26 @@ Namespace Global.System.Data.OleDb
         End Function
     End Class
 
+    Public Class OleDbTransaction
+        Private ReadOnly Connection As OleDbConnection
+        Private ReadOnly Sqlite As SqliteTransaction
+
+        Friend Sub New(ByVal connection As OleDbConnection)
+            Me.Connection = connection
+            Sqlite = connection.Sqlite.BeginTransaction()
+        End Sub
+
+        Public Sub Commit()
+            Sqlite.Commit()
+            Connection.Pending = Nothing
+        End Sub
+
+        Public Sub Rollback()
+            Sqlite.Rollback()
+            Connection.Pending = Nothing
+        End Sub
+    End Class
+
     Public Class OleDbParameterCollection
         Inherits List(Of Object)
 
@@ -84,6 +111,7 @@ Namespace Global.System.Data.OleDb
 
         Public Property CommandText As String
         Public Property Connection As OleDbConnection
+        Public Property Transaction As OleDbTransaction
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
@@ -98,7 +126,9 @@ Namespace Global.System.Data.OleDb
             End Using
         End Function
 
+        ''' <summary>Jet refuses a command that is not in its connection's pending transaction, or is in a finished one.</summary>
         Friend Function Build() As SqliteCommand
+            If Transaction IsNot Connection.Pending Then Throw New InvalidOperationException("The command's Transaction is not the connection's pending transaction.")
             Dim sql As String = Jet.Translate(CommandText)
             Dim c As New SqliteCommand(sql, Connection.Sqlite)
             For i As Integer = 0 To Parameters.Count - 1
