@@ -149,7 +149,7 @@ Partial Public Class CommonExp
                 cMon.Items.Add(M(i) & CY)
             Next
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         End Try
 
     End Sub
@@ -239,8 +239,8 @@ Partial Public Class CommonExp
         End Try
     End Sub
     ''' <summary>
-    ''' Clicking either combo reloads both from the full Ledger list, which drops the narrowed lna
-    ''' list set at load.
+    ''' Clicking either combo reloads payTo from the full Ledger list, and lna too unless it was
+    ''' narrowed to the deposit groups at load.
     ''' </summary>
     Public Sub payTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles payTo.Click, lna.Click
         Try
@@ -248,10 +248,11 @@ Partial Public Class CommonExp
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet()
             r = adp.Fill(ds1, "cha")
-            lna.Items.Clear()
+            Dim allLna As Boolean = (Me.Text <> "Advance & Security Deposits")
+            If allLna Then lna.Items.Clear()
             payTo.Items.Clear()
             For i As Integer = 0 To r - 1
-                lna.Items.Add(ds1.Tables("cha").Rows(i)(1).ToString)
+                If allLna Then lna.Items.Add(ds1.Tables("cha").Rows(i)(1).ToString)
                 payTo.Items.Add(ds1.Tables("cha").Rows(i)(1).ToString)
             Next
 
