@@ -176,10 +176,34 @@ Partial Public Class CommonExp
                     MsgBox("Insufficient Fund in the Account.")
                 End If
             End If
+            If fual.Visible = True Then
+                If fNam.Text = "" Or fQty.Text = "" Then
+                    MsgBox("Fual Type Not Selected.")
+                    Exit Sub
+                End If
+            ElseIf tax.Visible = True Then
+            ElseIf loan.Visible = True Then
+            ElseIf salary.Visible = True Then
+                If cnam.Text = "" Or camt.Text = "" Or cMon.Text = "" Then
+                    MsgBox("Month/Name/Amount Not Selected.")
+                    Exit Sub
+                End If
+            ElseIf repair.Visible = True Then
+            ElseIf Depre.Visible = True Then
+                If asNam.Text = "" Or curVal.Text = "" Or dVal.Text = "" Then
+                    MsgBox("Name/Amount Not Selected.")
+                    Exit Sub
+                End If
+            ElseIf common.Visible = True Then
+                If comNa.Text = "" Then
+                    MsgBox("Name Not Selected.")
+                    Exit Sub
+                End If
+            End If
             ' The Finally block closes cn on every path, including each Exit Sub inside this Try.
             If cn.State = ConnectionState.Closed Then cn.Open()
-            ' VoucherSave has already run when the detail checks below are reached, so an Exit Sub
-            ' there skips the ledger postings for this voucher.
+            ' The panel fields are checked above before VoucherSave runs, so a missing detail stops
+            ' the save before the voucher is written.
             VoucherSave()
             i = LedgerId(lna.Text)
 
