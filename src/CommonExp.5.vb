@@ -153,32 +153,42 @@ Partial Public Class CommonExp
         Dim j As Integer
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim xlApp As excel.Application = New excel.ApplicationClass()
-        Dim xlWorkBook As excel.Workbook = xlApp.Workbooks.Add(misValue)
-        ' Finds the sheet by the name "sheet1", which depends on Excel's default name for the
-        ' first sheet of a new workbook.
-        Dim xlWorkSheet1 As excel.Worksheet = CType(xlWorkBook.Sheets("sheet1"), excel.Worksheet)
-        For i = 0 To dg1.ColumnCount - 1
-            ' Excel cells are 1-based, so grid column i goes to sheet column i + 1, and row 1
-            ' holds the headers.
-            xlWorkSheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-        ' Stopping at RowCount - 2 leaves out the grid's last row, which is the blank new-row line
-        ' when adding rows is allowed. With 5 grid rows, 4 are exported to sheet rows 2 to 5.
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                ' Every exported cell must hold a value. ToString on a Nothing value throws, and
-                ' nothing in this handler catches it.
-                xlWorkSheet1.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+        Dim xlWorkBook As excel.Workbook = Nothing
+        Dim xlWorkSheet1 As excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            xlWorkBook = xlApp.Workbooks.Add(misValue)
+            ' Finds the sheet by the name "sheet1", which depends on Excel's default name for the
+            ' first sheet of a new workbook.
+            xlWorkSheet1 = CType(xlWorkBook.Sheets("sheet1"), excel.Worksheet)
+            For i = 0 To dg1.ColumnCount - 1
+                ' Excel cells are 1-based, so grid column i goes to sheet column i + 1, and row 1
+                ' holds the headers.
+                xlWorkSheet1.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
-        xlWorkSheet1.SaveAs("report.xls")
-        xlWorkBook.Close()
-        xlApp.Quit()
-        releaseObject(xlApp)
-        releaseObject(xlWorkBook)
-        releaseObject(xlWorkSheet1)
-        MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            ' Stopping at RowCount - 2 leaves out the grid's last row, which is the blank new-row
+            ' line when adding rows is allowed. With 5 grid rows, 4 are exported to sheet rows 2
+            ' to 5.
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    ' Every exported cell must hold a value. ToString on a Nothing value throws,
+                    ' and the export then stops.
+                    xlWorkSheet1.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+            xlWorkSheet1.SaveAs(reportPath)
+        Catch ex As Exception
+            MsgBox(ex.ToString)
+            Exit Sub
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
+            releaseObject(xlApp)
+            releaseObject(xlWorkBook)
+            releaseObject(xlWorkSheet1)
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub cnam_TextChanged(sender As Object, e As EventArgs) Handles cnam.TextChanged
@@ -320,6 +330,8 @@ Partial Public Class CommonExp
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            cn.Close()
         End Try
     End Sub
     ''' <summary>
@@ -328,36 +340,37 @@ Partial Public Class CommonExp
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
-            Dim printFont As New Font("Courier New", 8, FontStyle.Bold)
-            Dim PrintAreaHeight, PrintAreaWidth, marginLeft, marginTop As Integer
-            With PrintDocument1.DefaultPageSettings
-                PrintAreaHeight = .PaperSize.Height - .Margins.Top - .Margins.Bottom
-                PrintAreaWidth = .PaperSize.Width - .Margins.Left - .Margins.Right
-                marginLeft = .Margins.Left
-                marginTop = .Margins.Top
-            End With
+            Using printFont As New Font("Courier New", 8, FontStyle.Bold)
+                Dim PrintAreaHeight, PrintAreaWidth, marginLeft, marginTop As Integer
+                With PrintDocument1.DefaultPageSettings
+                    PrintAreaHeight = .PaperSize.Height - .Margins.Top - .Margins.Bottom
+                    PrintAreaWidth = .PaperSize.Width - .Margins.Left - .Margins.Right
+                    marginLeft = .Margins.Left
+                    marginTop = .Margins.Top
+                End With
 
-            Dim iNumberofLinesPerPage As Integer = Math.Round(PrintAreaHeight / 1)
+                Dim iNumberofLinesPerPage As Integer = Math.Round(PrintAreaHeight / 1)
 
-            Dim rectPrintingArea As New Rectangle(marginLeft, marginTop, PrintAreaWidth, PrintAreaHeight)
+                Dim rectPrintingArea As New Rectangle(marginLeft, marginTop, PrintAreaWidth, PrintAreaHeight)
 
-            Dim fmt As New StringFormat(StringFormatFlags.LineLimit)
-            Dim intLinesFilled As Integer
-            Dim intCharsFitted As Integer
-            ' Mid is 1-based, so a + 1 starts at the same character as Substring(a). LineLimit
-            ' counts only lines that fit whole.
-            e.Graphics.MeasureString(Mid(TextToPrint, a + 1), printFont, New SizeF(PrintAreaWidth, PrintAreaHeight), fmt, intCharsFitted, intLinesFilled)
+                Dim fmt As New StringFormat(StringFormatFlags.LineLimit)
+                Dim intLinesFilled As Integer
+                Dim intCharsFitted As Integer
+                ' Mid is 1-based, so a + 1 starts at the same character as Substring(a). LineLimit
+                ' counts only lines that fit whole.
+                e.Graphics.MeasureString(Mid(TextToPrint, a + 1), printFont, New SizeF(PrintAreaWidth, PrintAreaHeight), fmt, intCharsFitted, intLinesFilled)
 
-            e.Graphics.DrawString(TextToPrint.Substring(a, intCharsFitted), New Font("Courier New", 8, FontStyle.Bold), Brushes.Black, rectPrintingArea, fmt)
-            a += intCharsFitted
-            ' Setting HasMorePages to True makes the document raise this event again. a is reset
-            ' to 0 only after the last page, so the next job starts at the top.
-            If a < TextToPrint.Length Then
-                e.HasMorePages = True
-            Else
-                e.HasMorePages = False
-                a = 0
-            End If
+                e.Graphics.DrawString(TextToPrint.Substring(a, intCharsFitted), printFont, Brushes.Black, rectPrintingArea, fmt)
+                a += intCharsFitted
+                ' Setting HasMorePages to True makes the document raise this event again. a is reset
+                ' to 0 only after the last page, so the next job starts at the top.
+                If a < TextToPrint.Length Then
+                    e.HasMorePages = True
+                Else
+                    e.HasMorePages = False
+                    a = 0
+                End If
+            End Using
 
         Catch ex As Exception
             MsgBox(ex.ToString)
