@@ -157,7 +157,7 @@ Partial Public Class DailySheetBank
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         Finally
         End Try
     End Sub
@@ -200,8 +200,8 @@ Partial Public Class DailySheetBank
                 MsgBox(lna1.Text & " Invalid Ledger.")
                 Return
             End If
-            ' Only an empty amount is stopped here. Text that is not a number fails later in CDbl,
-            ' after the voucher row has been written.
+            ' Only an empty amount is stopped here. Text that is not a number fails in CDbl below,
+            ' before the voucher row is written.
             If dAmt1.Text = "" Then
                 MsgBox("Empty  Amount.")
                 Return
@@ -212,6 +212,7 @@ Partial Public Class DailySheetBank
                 cn.Open()
             End If
 
+            Dim amount1 As Double = CDbl(dAmt1.Text)
             VoucherSave()
 
             ' The bank side of a payment is a 'Dr' row naming the party, with 0 in column 5 and
@@ -223,7 +224,7 @@ Partial Public Class DailySheetBank
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", lna1.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt1.Text))
+            cmd.Parameters.AddWithValue("?", amount1)
             cmd.Parameters.AddWithValue("?", rema1.Text)
             cmd.ExecuteNonQuery()
 
@@ -233,7 +234,7 @@ Partial Public Class DailySheetBank
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", Blna.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt1.Text))
+            cmd.Parameters.AddWithValue("?", amount1)
             cmd.Parameters.AddWithValue("?", rema1.Text)
             cmd.ExecuteNonQuery()
             ' Refreshes the day's list so the new payment appears, then clears the amount so the
@@ -398,6 +399,7 @@ Partial Public Class DailySheetBank
                 cn.Open()
             End If
 
+            Dim amount2 As Double = CDbl(dAmt2.Text)
             VoucherSave()
 
             ' A receipt reverses the payment layout. The bank row is 'Cr' with the amount in
@@ -408,7 +410,7 @@ Partial Public Class DailySheetBank
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", lna2.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt2.Text))
+            cmd.Parameters.AddWithValue("?", amount2)
             cmd.Parameters.AddWithValue("?", rema2.Text)
             cmd.ExecuteNonQuery()
 
@@ -418,7 +420,7 @@ Partial Public Class DailySheetBank
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", Blna.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt2.Text))
+            cmd.Parameters.AddWithValue("?", amount2)
             cmd.Parameters.AddWithValue("?", rema2.Text)
             cmd.ExecuteNonQuery()
             show2_Click(sender, e)
