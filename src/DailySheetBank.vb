@@ -20,42 +20,46 @@ Partial Public Class DailySheetBank
 
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim xlApp As Microsoft.Office.Interop.Excel.Application
-        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook
-        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet
+        Dim xlWorkBook As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim xlWorkSheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Dim misValue As Object = System.Reflection.Missing.Value
         Dim i As Integer
         Dim j As Integer
 
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         xlApp = New Microsoft.Office.Interop.Excel.ApplicationClass
-        xlWorkBook = xlApp.Workbooks.Add(misValue)
-        xlWorkSheet = xlWorkBook.Sheets("sheet1")
+        Try
+            xlWorkBook = xlApp.Workbooks.Add(misValue)
+            xlWorkSheet = xlWorkBook.Sheets("sheet1")
 
-        For i = 0 To dg1.ColumnCount - 1
-            ' Excel cells are 1-based, so grid column 0 goes to column 1 and the header fills row
-            ' 1.
-            xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-
-        ' Stops one row short of RowCount, so the grid's last row is never exported.
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                ' Data starts at sheet row 2, below the header. Grid row 0 goes to sheet row 2.
-                xlWorkSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+            For i = 0 To dg1.ColumnCount - 1
+                ' Excel cells are 1-based, so grid column 0 goes to column 1 and the header fills
+                ' row 1.
+                xlWorkSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
 
-        xlWorkSheet.SaveAs("report.xls")
-        xlWorkBook.Close()
-        xlApp.Quit()
+            ' Stops one row short of RowCount, so the grid's last row is never exported.
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    ' Data starts at sheet row 2, below the header. Grid row 0 goes to sheet row 2.
+                    xlWorkSheet.Cells(i + 2, j + 1) = Convert.ToString(dg1(j, i).Value)
+                Next
+            Next
 
-        ' Each COM object is released only after the workbook is closed and Excel has quit.
-        Me.releaseObject(xlApp)
-        Me.releaseObject(xlWorkBook)
-        Me.releaseObject(xlWorkSheet)
+            xlWorkSheet.SaveAs(reportPath)
+        Finally
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close(False)
+            xlApp.Quit()
 
-        MsgBox("You can find the file report.xls")
+            ' Each COM object is released only after the workbook is closed and Excel has quit.
+            Me.releaseObject(xlApp)
+            Me.releaseObject(xlWorkBook)
+            Me.releaseObject(xlWorkSheet)
+        End Try
+
+        MsgBox("You can find the file " & reportPath)
         ' Opens a new Excel process on the file saved just above.
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
 
