@@ -25,36 +25,41 @@ Partial Public Class DailySheetCash
         Dim ix, jx As Integer
         Dim ms As Object = System.Reflection.Missing.Value
 
+        Dim reportPath As String = Path.GetFullPath("report.xls")
         Dim exApl As New Excel.Application
-        Dim exBk As Excel.Workbook = exApl.Workbooks.Add(ms)
-        Dim exSt As Excel.Worksheet
-        exSt = exBk.Sheets("sheet1")
+        Dim exBk As Excel.Workbook = Nothing
+        Dim exSt As Excel.Worksheet = Nothing
+        Try
+            exBk = exApl.Workbooks.Add(ms)
+            exSt = exBk.Sheets("sheet1")
 
-        For ix = 0 To dg1.ColumnCount - 1
-            exSt.Cells(1, ix + 1) = dg1.Columns(ix).HeaderText
-        Next
-
-        ' Stops one row short of dg1.RowCount, so the grid's last row is never exported; with 4
-        ' grid rows, rows 0 to 2 are written.
-        For ix = 0 To dg1.RowCount - 2
-            For jx = 0 To dg1.ColumnCount - 1
-                ' Sheet row 1 holds the headers, so grid row ix lands on sheet row ix + 2 and
-                ' column jx on jx + 1, since Excel cells are 1-based. Every exported cell must
-                ' hold a value, or ToString fails.
-                exSt.Cells(ix + 2, jx + 1) = dg1.Item(jx, ix).Value.ToString
+            For ix = 0 To dg1.ColumnCount - 1
+                exSt.Cells(1, ix + 1) = dg1.Columns(ix).HeaderText
             Next
-        Next
 
-        ' Close and Quit run before the COM references are released, so Excel is not left open.
-        exSt.SaveAs("report.xls")
-        exBk.Close()
-        exApl.Quit()
+            ' Stops one row short of dg1.RowCount, so the grid's last row is never exported; with 4
+            ' grid rows, rows 0 to 2 are written.
+            For ix = 0 To dg1.RowCount - 2
+                For jx = 0 To dg1.ColumnCount - 1
+                    ' Sheet row 1 holds the headers, so grid row ix lands on sheet row ix + 2 and
+                    ' column jx on jx + 1, since Excel cells are 1-based. An empty cell is
+                    ' written as an empty string.
+                    exSt.Cells(ix + 2, jx + 1) = Convert.ToString(dg1.Item(jx, ix).Value)
+                Next
+            Next
 
-        releaseObject(exApl)
-        releaseObject(exBk)
-        releaseObject(exSt)
-        MsgBox("You can find the file report.xls")
-        Process.Start("excel.Exe", "report.xls")
+            ' Close and Quit run before the COM references are released, so Excel is not left open.
+            exSt.SaveAs(reportPath)
+        Finally
+            If exBk IsNot Nothing Then exBk.Close(False)
+            exApl.Quit()
+
+            releaseObject(exApl)
+            releaseObject(exBk)
+            releaseObject(exSt)
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Public Function LedgerId(ByVal ln As String) As Integer
