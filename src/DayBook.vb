@@ -320,8 +320,9 @@ Public Class DayBook
                     st = "select * from BonusSalaryItem where vNo=" & vNo
                     adp = New OleDbDataAdapter(st, cn)
                     q = adp.Fill(ds12, "INV")
-                    ' If the voucher has no BonusSalaryItem row, this throws. The handler
-                    ' below then leaves this and all later salary rows without a name prefix.
+                    ' A voucher with no BonusSalaryItem row is skipped and keeps its
+                    ' unprefixed name; later salary rows are still prefixed.
+                    If q = 0 Then Continue For
                     pName = ds12.Tables("INV").Rows(0)(4).ToString
 
 
