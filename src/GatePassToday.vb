@@ -155,6 +155,10 @@ Public Class GatePassToday
             dsDepo = New DataSet
             dg1.DataSource = dsDepo
             r = adp.Fill(dsDepo, "cha")
+            If r = 0 Then
+                MsgBox("No Sale for the Date.")
+                Exit Sub
+            End If
             Dim pno As String, dat As String, vno As String, remk As String, challan As String, commo As String, bag As String, kgb As String, qty As String
             pno = cNo.Text
             dat = cdat.Text
@@ -321,6 +325,8 @@ Public Class GatePassToday
         TextToPrint = TextToPrint & st & Environment.NewLine
     End Sub
     Public Sub ItemsToBePrinted()
+        count = 0
+        totamt = 0
         Try
 
             st = "select  * from GatePass where PassNo=?"
@@ -423,8 +429,10 @@ Public Class GatePassToday
             ' Print as many characters will fit in the rectangle
 
             e.Graphics.DrawString(TextToPrint.Substring(m_nPrintingIndex, charsFitted), _
-            New Font("Courier New", 8, FontStyle.Bold), _
+            printFont, _
             Brushes.Black, rectPrintingArea, fmt)
+            printFont.Dispose()
+            fmt.Dispose()
 
             ' Move the start index of our string, so the next pass of this  
             ' method will start printing where we left off. 
