@@ -273,8 +273,8 @@ Public Class MainMenu
     Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
         Dim com As New CommonExp
         com.CommonExp_Load(sender, e)
-        com.Text = "Courier && Post Expenses"
-        com.ti.Text = "Courier & Post Expenses"
+        com.Text = "Courier & Post Expenses"
+        com.ti.Text = "Courier && Post Expenses"
         com.lna.Text = "Courier & Post Expenses"
         com.Show()
     End Sub
@@ -459,7 +459,7 @@ Public Class MainMenu
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Dim com As New CommonExp
         com.CommonExp_Load(sender, e)
-        com.Text = "Insurance && Pollution Exp."
+        com.Text = "Insurance & Pollution Exp."
         com.ti.Text = "Insurance && Pollution Exp."
         com.lna.Text = ""
         com.Show()
@@ -506,7 +506,7 @@ Public Class MainMenu
         Dim exp As New CommonExp
         exp.CommonExp_Load(sender, e)
         exp.Text = "Payment for Advance & Deposits"
-        exp.ti.Text = "Payment for Advance & Deposits"
+        exp.ti.Text = "Payment for Advance && Deposits"
         exp.lna.Text = "<Advance & Deposits>"
         exp.lnagrp.Text = "Advance & Deposits"
         exp.Show()
