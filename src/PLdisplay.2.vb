@@ -308,7 +308,7 @@ Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
                     combC = combC + Val(combds.Tables("cha").Rows(0).Item(0).ToString)
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.ToString)
             End Try
 
             Try
@@ -321,7 +321,7 @@ Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
                     combC = combC + Val(combds.Tables("cha").Rows(0).Item(0).ToString)
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.ToString)
             End Try
 
             combst = "Dsn=RationAddi"
@@ -336,7 +336,7 @@ Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
                     combC = combC + Val(combds1.Tables("cha").Rows(0).Item(0).ToString)
                 End If
             Catch ex As Exception
-
+                MsgBox(ex.ToString)
             End Try
 
             combstr = "select sum(mi.Qty*FreightRate + mi.Qty*LoadingRate + mi.Qty*UnloadingRate) from MemoItem mi, MemoMaster mm, RateDealer rd, dealer dd where mm.DealerCode=rd.DealerCode AND  mi.MemoNo=mm.MemoNo and mm.DealerCode=dd.DealerCode"
@@ -350,7 +350,7 @@ Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
                 End If
 
             Catch ex As Exception
-
+                MsgBox(ex.ToString)
             End Try
 
             If cn.State = ConnectionState.Closed Then
