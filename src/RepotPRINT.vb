@@ -175,4 +175,13 @@ Public Class RepotPRINT
 
     End Sub
 
+    Private Sub RepotPRINT_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim doc As ReportDocument = TryCast(CRV1.ReportSource, ReportDocument)
+        CRV1.ReportSource = Nothing
+        If doc IsNot Nothing Then
+            doc.Close()
+            doc.Dispose()
+        End If
+    End Sub
+
 End Class

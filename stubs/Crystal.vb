@@ -31,6 +31,9 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub SetDataSource(ByVal table As DataTable)
             DataSource = table
         End Sub
+
+        Public Sub Close()
+        End Sub
     End Class
 
     Public Class ReportClass
@@ -69,7 +72,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
             End Get
             Set(ByVal value As Object)
                 report = value
-                DataSource = CType(value, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
+                DataSource = If(value Is Nothing, Nothing, CType(value, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource)
             End Set
         End Property
     End Class
