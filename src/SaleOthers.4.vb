@@ -186,7 +186,7 @@ Partial Public Class SaleOthers
             cmd.Parameters.AddWithValue("?", cdat.Text)
             r = cmd.ExecuteNonQuery
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         Finally
             cn.Close()
         End Try
@@ -514,6 +514,9 @@ Partial Public Class SaleOthers
                 MsgBox(" Empty Field Data.")
                 Exit Sub
             End If
+            Dim billNo As Double = CDbl(cNo.Text)
+            Dim othAmt As Double = CDbl(OtherAmt1.Text)
+            Dim netAmt As Double = CDbl(net.Text)
             ' Writes the voucher first because the header below stores vno.Text, which VoucherSave
             ' sets. VoucherSave closes the connection, so it is reopened after.
             VoucherSave()
@@ -526,15 +529,15 @@ Partial Public Class SaleOthers
             ' the literals fill the rest.
             st = "INSERT INTO SaleMaster VALUES(?,?,?,?,?,?,?,?,?,?,?,'',0,0,0,0,0,'',0,'',0)"
             cmd = New OleDb.OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("?", CDbl(cNo.Text))
+            cmd.Parameters.AddWithValue("?", billNo)
             cmd.Parameters.AddWithValue("?", cdat.Text)
             cmd.Parameters.AddWithValue("?", bNam.Text.Trim)
             cmd.Parameters.AddWithValue("?", cAdd.Text.Trim)
             cmd.Parameters.AddWithValue("?", tno.Text.Trim)
             cmd.Parameters.AddWithValue("?", crem.Text)
             cmd.Parameters.AddWithValue("?", CDbl(vno.Text))
-            cmd.Parameters.AddWithValue("?", CDbl(OtherAmt1.Text))
-            cmd.Parameters.AddWithValue("?", CDbl(net.Text))
+            cmd.Parameters.AddWithValue("?", othAmt)
+            cmd.Parameters.AddWithValue("?", netAmt)
             cmd.Parameters.AddWithValue("?", aadh.Text)
             cmd.Parameters.AddWithValue("?", lna.Text)
             cmd.ExecuteNonQuery()
