@@ -88,7 +88,7 @@ Partial Public Class SaleOthers
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", fAmt.Text)
                     cmd.Parameters.AddWithValue("?", vno.Text)
-                    cmd.ExecuteNonQuery()
+                    If cmd.ExecuteNonQuery() = 0 Then Throw
                 End Try
 
             Else
@@ -113,7 +113,7 @@ Partial Public Class SaleOthers
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", fAmt.Text)
                     cmd.Parameters.AddWithValue("?", vno.Text)
-                    cmd.ExecuteNonQuery()
+                    If cmd.ExecuteNonQuery() = 0 Then Throw
                 End Try
 
             End If
@@ -229,7 +229,10 @@ Partial Public Class SaleOthers
         netCalcu()
     End Sub
     Private Sub ttax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ttax.Click
-        ttax.Text = Format(Val(CDbl(CGSTamt.Text) + 0 + CDbl(SGSTamt.Text)), "0.00")
+        Try
+            ttax.Text = Format(Val(CDbl(CGSTamt.Text) + 0 + CDbl(SGSTamt.Text)), "0.00")
+        Catch ex As Exception
+        End Try
         netCalcu()
     End Sub
     Sub netCalcu()
@@ -303,7 +306,10 @@ Partial Public Class SaleOthers
             SGSTamt.Text = imp
         Catch ex As Exception
         End Try
-        ttax.Text = Format(Val(CDbl(CGSTamt.Text) + 0 + CDbl(SGSTamt.Text)), "0.00")
+        Try
+            ttax.Text = Format(Val(CDbl(CGSTamt.Text) + 0 + CDbl(SGSTamt.Text)), "0.00")
+        Catch ex As Exception
+        End Try
         netCalcu()
 
     End Sub
