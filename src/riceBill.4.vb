@@ -7,13 +7,13 @@ Partial Public Class riceBill
     ''' 330.40.
     ''' </summary>
     Private Sub net_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles net.Click
-        ' CDbl needs numeric text in rate, quantity and the three GST rate boxes; the Val reads
-        ' treat blank or non-numeric text as zero.
+        ' CDbl needs numeric text in rate and quantity; the Val reads, including the three GST
+        ' rate boxes, treat blank or non-numeric text as zero.
         amt.Text = Format(CDbl(crat.Text) * CDbl(cqt.Text), "0.00")
         camt.Text = Format(Val(amt.Text) - Val(lamt.Text), "0.00")
-        CGSTamt.Text = Format((CDbl(camt.Text) * CDbl(CGSTrat.Text)) / 100, "0.00")
-        SGSTamt.Text = Format((CDbl(camt.Text) * CDbl(SGSTrat.Text)) / 100, "0.00")
-        IGSTamt.Text = Format((CDbl(camt.Text) * CDbl(IGSTrat.Text) / 100), "0.00")
+        CGSTamt.Text = Format((CDbl(camt.Text) * Val(CGSTrat.Text)) / 100, "0.00")
+        SGSTamt.Text = Format((CDbl(camt.Text) * Val(SGSTrat.Text)) / 100, "0.00")
+        IGSTamt.Text = Format((CDbl(camt.Text) * Val(IGSTrat.Text) / 100), "0.00")
         tax.Text = Format(Val(CGSTamt.Text) + Val(SGSTamt.Text) + Val(IGSTamt.Text) + Val(cess.Text), "0.00")
         net.Text = Format(Val(camt.Text) + Val(tax.Text), "0.00")
     End Sub
@@ -52,7 +52,7 @@ Partial Public Class riceBill
             cmd.Parameters.AddWithValue("@Vehicle", tno.Text)
             cmd.ExecuteNonQuery()
         Catch ex As Exception
-
+            MsgBox(ex.ToString)
         Finally
             cn.Close()
         End Try
@@ -139,10 +139,10 @@ Partial Public Class riceBill
             co.Text = r
             dg1.DataSource = dsDepo
             dg1.DataMember = "cha"
-            Dim sumQty, sumInt As Single
+            Dim sumQty, sumInt As Double
             sumQty = 0
             sumInt = 0
-            Dim tax, amt As Single
+            Dim tax, amt As Double
             tax = 0
             amt = 0
             For i As Integer = 0 To r - 1
