@@ -75,29 +75,36 @@ Public Class stock
     Private Sub exp_excel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim xlapp As New Microsoft.Office.Interop.Excel.Application ' creating object of excel application
         Dim missing As Object = System.Reflection.Missing.Value ' creating value which represents no value
-        Dim work_book As Microsoft.Office.Interop.Excel.Workbook = xlapp.Workbooks.Add(missing) ' creating work book
-        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = work_book.Sheets("sheet1") ' creating sheet 
+        Dim work_book As Microsoft.Office.Interop.Excel.Workbook = Nothing
+        Dim sheet As Microsoft.Office.Interop.Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            work_book = xlapp.Workbooks.Add(missing) ' creating work book
+            sheet = work_book.Sheets("sheet1") ' creating sheet 
 
-        For c = 0 To dg1.ColumnCount - 1 ' taking column value of datagridview
-            sheet.Cells(1, c + 1) = dg1.Columns(c).HeaderText
-        Next
-
-        ' RowCount - 2 leaves out the grid's trailing new-row line.
-        For c = 0 To dg1.RowCount - 2
-            For a = 0 To dg1.ColumnCount - 1
-                sheet.Cells(c + 2, a + 1) = dg1.Item(a, c).Value.ToString
+            For c = 0 To dg1.ColumnCount - 1 ' taking column value of datagridview
+                sheet.Cells(1, c + 1) = dg1.Columns(c).HeaderText
             Next
-        Next
-        sheet.SaveAs("report.xls")
-        work_book.Close()
-        ' releasing memory
-        xlapp.Quit()
-        ' Quit comes before the release calls so Excel can close once the references are dropped.
-        releaseObject(xlapp)
-        releaseObject(work_book)
-        releaseObject(sheet)
-        MsgBox("You can find the file report.xls")
-        Process.Start("excel.Exe", "report.xls") ' for calling excel application
+
+            ' RowCount - 2 leaves out the grid's trailing new-row line.
+            For c = 0 To dg1.RowCount - 2
+                For a = 0 To dg1.ColumnCount - 1
+                    sheet.Cells(c + 2, a + 1) = dg1.Item(a, c).Value.ToString
+                Next
+            Next
+            sheet.SaveAs(reportPath)
+        Finally
+            If work_book IsNot Nothing Then work_book.Close(False)
+            ' releasing memory
+            xlapp.Quit()
+            ' Quit comes before the release calls so Excel can close once the references are
+            ' dropped.
+            releaseObject(xlapp)
+            releaseObject(work_book)
+            releaseObject(sheet)
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        Process.Start("excel.Exe", """" & reportPath & """") ' for calling excel application
     End Sub
 
     Private Sub dgSum_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgSum.Click
