@@ -312,7 +312,7 @@ Public Class BagHandle
             cmd = SqlCmd(st, CDbl(vno.Text), rdat.Text)
             r = cmd.ExecuteNonQuery
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
     ''' <summary>

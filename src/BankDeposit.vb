@@ -569,7 +569,7 @@ a:
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         Finally
         End Try
     End Sub

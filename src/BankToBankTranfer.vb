@@ -406,7 +406,7 @@ Public Class BankToBankTranfer
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
     '=============================================================================

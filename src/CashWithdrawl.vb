@@ -329,7 +329,7 @@ Public Class CashWithdrawl
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
     '=============================================================================

@@ -233,7 +233,7 @@ Partial Public Class CommonExp
             cmd.Parameters.AddWithValue("@vDate", dDat.Text)
             r = cmd.ExecuteNonQuery
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
 
         Finally
         End Try

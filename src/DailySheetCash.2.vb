@@ -13,6 +13,7 @@ Partial Public Class DailySheetCash
 
             If cn.State = ConnectionState.Closed Then cn.Open()
 
+            Dim amount2 As Double = CDbl(dAmt2.Text)
             ' VoucherSave runs before both ledger rows are written. The two rows share vno.Text as
             ' their voucher number.
             VoucherSave()
@@ -24,7 +25,7 @@ Partial Public Class DailySheetCash
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", vno.Text)
             cmd.Parameters.AddWithValue("?", lna2.Text)
-            cmd.Parameters.AddWithValue("?", dAmt2.Text)
+            cmd.Parameters.AddWithValue("?", amount2)
             cmd.Parameters.AddWithValue("?", rema2.Text)
             cmd.ExecuteNonQuery()
 
@@ -33,7 +34,7 @@ Partial Public Class DailySheetCash
             st = String.Concat(saa)
             cmd = New OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", vno.Text)
-            cmd.Parameters.AddWithValue("?", dAmt2.Text)
+            cmd.Parameters.AddWithValue("?", amount2)
             cmd.Parameters.AddWithValue("?", rema2.Text)
             cmd.ExecuteNonQuery()
 

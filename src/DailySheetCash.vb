@@ -239,7 +239,7 @@ Partial Public Class DailySheetCash
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         Finally
         End Try
     End Sub
@@ -276,8 +276,8 @@ Partial Public Class DailySheetCash
                 MsgBox(lna1.Text & " Invalid Ledger.")
                 Return
             End If
-            ' Only an empty amount is stopped here. Text that is not a number fails later in CDbl,
-            ' after the voucher row has been written.
+            ' Only an empty amount is stopped here. Text that is not a number fails in CDbl below,
+            ' before the voucher row is written.
             If dAmt1.Text = "" Then
                 MsgBox("Empty  Amount.")
                 Return
@@ -288,6 +288,7 @@ Partial Public Class DailySheetCash
                 cn.Open()
             End If
 
+            Dim amount1 As Double = CDbl(dAmt1.Text)
             VoucherSave()
 
             ' The cash side of a payment is a 'Dr' row naming the party, with 0 in column 5 and
@@ -299,7 +300,7 @@ Partial Public Class DailySheetCash
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
             cmd.Parameters.AddWithValue("?", lna1.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt1.Text))
+            cmd.Parameters.AddWithValue("?", amount1)
             cmd.Parameters.AddWithValue("?", rema1.Text)
             cmd.ExecuteNonQuery()
 
@@ -308,7 +309,7 @@ Partial Public Class DailySheetCash
             st = "insert into L" & lid & " values(" & CLng(vno.Text) & ",?,'Cr','Cash','Payment',?,0,?)"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", dDat.Text)
-            cmd.Parameters.AddWithValue("?", CDbl(dAmt1.Text))
+            cmd.Parameters.AddWithValue("?", amount1)
             cmd.Parameters.AddWithValue("?", rema1.Text)
             cmd.ExecuteNonQuery()
             ' Refreshes the day's list so the new payment appears, then clears the amount so the

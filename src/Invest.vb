@@ -173,7 +173,7 @@ Public Class Invest
             r = cmd.ExecuteNonQuery()
 
         Catch ex As Exception
-            MsgBox(ex.ToString)
+            Throw
         End Try
     End Sub
 End Class
