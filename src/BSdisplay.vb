@@ -24,38 +24,42 @@ Partial Public Class BSdisplay
     ''' </summary>
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim m_xls As Excel.Application
-        Dim m_xlsNot As Excel.Workbook
-        Dim m_xlsSheet As Excel.Worksheet
+        Dim m_xlsNot As Excel.Workbook = Nothing
+        Dim m_xlsSheet As Excel.Worksheet = Nothing
 
         Dim i As Integer
         Dim j As Integer
         Dim MissingValue As Object
         MissingValue = Reflection.Missing.Value
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
         m_xls = New Excel.ApplicationClass
-        m_xlsNot = m_xls.Workbooks.Add(MissingValue) ' <-- Generates 1 sheet
-        m_xlsSheet = m_xlsNot.Sheets.Item("sheet1")
+        Try
+            m_xlsNot = m_xls.Workbooks.Add(MissingValue) ' <-- Generates 1 sheet
+            m_xlsSheet = m_xlsNot.Sheets.Item("sheet1")
 
-        For i = 0 To dg1.ColumnCount - 1
-            m_xlsSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-        ' Stops before the grid's last row, so the final row of the grid is not exported.
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                m_xlsSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString
+            For i = 0 To dg1.ColumnCount - 1
+                m_xlsSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
+            ' Stops before the grid's last row, so the final row of the grid is not exported.
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    m_xlsSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString
+                Next
+            Next
 
-        m_xlsSheet.SaveAs("report.xls")
-        m_xlsNot.Close() 'Close the Workbook.
+            m_xlsSheet.SaveAs(reportPath)
+        Finally
+            If m_xlsNot IsNot Nothing Then m_xlsNot.Close(False) 'Close the Workbook.
 
-        ' Excel is quit before the COM references are released, so the process is not left holding
-        ' the closed workbook.
-        m_xls.Quit() ' Close Excel.
-        releaseObject(m_xls)
-        releaseObject((m_xlsNot))
-        releaseObject((m_xlsSheet))
-        MsgBox("You can find the file report.xls")
-        System.Diagnostics.Process.Start("excel.Exe", "report.xls")
+            ' Excel is quit before the COM references are released, so the process is not left
+            ' holding the closed workbook.
+            m_xls.Quit() ' Close Excel.
+            releaseObject(m_xls)
+            releaseObject((m_xlsNot))
+            releaseObject((m_xlsSheet))
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        System.Diagnostics.Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Private Sub disp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles disp.Click

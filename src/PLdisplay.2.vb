@@ -27,36 +27,43 @@ Partial Public Class PLdisplay
         ' default blank workbook.
         Dim misvalue As Object = System.Reflection.Missing.Value
         Dim ExcelApplication As New Excel.ApplicationClass
-        Dim ExcelWorkBook As Excel.Workbook = ExcelApplication.Workbooks.Add(misvalue)
-        ' The new workbook needs a sheet named "sheet1", or this lookup throws.
-        Dim ExcelWorksheet As _
-Excel.Worksheet = ExcelWorkBook.Sheets("sheet1")
+        Dim ExcelWorkBook As Excel.Workbook = Nothing
+        Dim ExcelWorksheet As Excel.Worksheet = Nothing
+        Dim reportPath As String = System.IO.Path.GetFullPath("report.xls")
+        Try
+            ExcelWorkBook = ExcelApplication.Workbooks.Add(misvalue)
+            ' The new workbook needs a sheet named "sheet1", or this lookup throws.
+            ExcelWorksheet = ExcelWorkBook.Sheets("sheet1")
 
-        For i = 0 To dg1.ColumnCount - 1
-            ' Excel cells are 1-based. Row 1 holds the headers, so grid column i goes to sheet
-            ' column i + 1.
-            ExcelWorksheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
+            For i = 0 To dg1.ColumnCount - 1
+                ' Excel cells are 1-based. Row 1 holds the headers, so grid column i goes to sheet
+                ' column i + 1.
+                ExcelWorksheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
 
-        Next
-
-        ' The loop stops at RowCount - 2, so the grid's last row is never written. Grid row i
-        ' lands on sheet row i + 2, under the header.
-        For i = 0 To dg1.RowCount - 2
-            For j = 0 To dg1.ColumnCount - 1
-                ExcelWorksheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
             Next
-        Next
 
-        ' Process.Start below opens the same relative name, so the two names must stay identical.
-        ExcelWorksheet.SaveAs("report.xls")
-        ' Order is close, quit, then release, so no live reference keeps Excel running after Quit.
-        ExcelWorkBook.Close()
-        ExcelApplication.Quit()
-        releaseObject(ExcelApplication)
-        releaseObject(ExcelWorkBook)
-        releaseObject(ExcelWorksheet)
-        MsgBox("You can find the file report.xls")
-        Process.Start("excel.Exe", "report.xls")
+            ' The loop stops at RowCount - 2, so the grid's last row is never written. Grid row i
+            ' lands on sheet row i + 2, under the header.
+            For i = 0 To dg1.RowCount - 2
+                For j = 0 To dg1.ColumnCount - 1
+                    ExcelWorksheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString()
+                Next
+            Next
+
+            ' Process.Start below opens the same full path, so the file is found wherever the
+            ' spreadsheet program keeps its own folder.
+            ExcelWorksheet.SaveAs(reportPath)
+        Finally
+            ' Order is close, quit, then release, so no live reference keeps Excel running after
+            ' Quit.
+            If ExcelWorkBook IsNot Nothing Then ExcelWorkBook.Close(False)
+            ExcelApplication.Quit()
+            releaseObject(ExcelApplication)
+            releaseObject(ExcelWorkBook)
+            releaseObject(ExcelWorksheet)
+        End Try
+        MsgBox("You can find the file " & reportPath)
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Sub openExp()

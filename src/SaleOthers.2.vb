@@ -27,31 +27,37 @@ Partial Public Class SaleOthers
     Private Sub exp_excel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exp_excel.Click
         Dim oMissing As Object = Reflection.Missing.Value
         Dim oExcel As New Excel.Application
-        Dim oBooks As Excel.Workbook = oExcel.Workbooks.Add(oMissing)
-        Dim oSheet As Excel.Worksheet = oBooks.Sheets("sheet1")
-        For i As Integer = 0 To dg1.ColumnCount - 1
-            ' Excel cells are 1-based: headers go in row 1, and grid row i goes to sheet row i +
-            ' 2.
-            oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
-        Next
-        ' Stops one short of RowCount, so the grid's last row (the blank new-row line when adding
-        ' rows is allowed) is not exported.
-        For i As Integer = 0 To dg1.RowCount - 2
-            For j As Integer = 0 To dg1.ColumnCount - 1
-                oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString
+        Dim oBooks As Excel.Workbook = Nothing
+        Dim oSheet As Excel.Worksheet = Nothing
+        Dim reportPath As String = Path.GetFullPath("report.xls")
+        Try
+            oBooks = oExcel.Workbooks.Add(oMissing)
+            oSheet = oBooks.Sheets("sheet1")
+            For i As Integer = 0 To dg1.ColumnCount - 1
+                ' Excel cells are 1-based: headers go in row 1, and grid row i goes to sheet row i +
+                ' 2.
+                oSheet.Cells(1, i + 1) = dg1.Columns(i).HeaderText
             Next
-        Next
-        oSheet.SaveAs("report.xls")
-        ' The workbook is closed and Excel quit before the COM references are released.
-        oBooks.Close()
-        oExcel.Quit()
-        releaseObject(oExcel)
-        releaseObject(oBooks)
-        releaseObject(oSheet)
-        MsgBox("You can find the file report.xls")
+            ' Stops one short of RowCount, so the grid's last row (the blank new-row line when
+            ' adding rows is allowed) is not exported.
+            For i As Integer = 0 To dg1.RowCount - 2
+                For j As Integer = 0 To dg1.ColumnCount - 1
+                    oSheet.Cells(i + 2, j + 1) = dg1(j, i).Value.ToString
+                Next
+            Next
+            oSheet.SaveAs(reportPath)
+        Finally
+            ' The workbook is closed and Excel quit before the COM references are released.
+            If oBooks IsNot Nothing Then oBooks.Close(False)
+            oExcel.Quit()
+            releaseObject(oExcel)
+            releaseObject(oBooks)
+            releaseObject(oSheet)
+        End Try
+        MsgBox("You can find the file " & reportPath)
         ' Opens the saved file in a separate Excel process, because the automation instance has
         ' already quit.
-        Process.Start("excel.Exe", "report.xls")
+        Process.Start("excel.Exe", """" & reportPath & """")
     End Sub
 
     Sub init()
