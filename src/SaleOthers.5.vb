@@ -869,6 +869,8 @@ Partial Public Class SaleOthers
             Dim linesFilled As Integer
             e.Graphics.MeasureString(Mid(TextToPrint, m_nPrintingIndex + 1), printFont, area.Size, fmt, charsFitted, linesFilled)
             e.Graphics.DrawString(TextToPrint.Substring(m_nPrintingIndex, charsFitted), printFont, Brushes.Black, area, fmt)
+            printFont.Dispose()
+            fmt.Dispose()
             m_nPrintingIndex += charsFitted
             ' Text left over goes on another page, which starts where this one stopped.
             If m_nPrintingIndex < TextToPrint.Length Then
