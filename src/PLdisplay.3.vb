@@ -209,7 +209,7 @@ Partial Public Class PLdisplay
     End Sub
 
     Private Sub BalSheet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalSheet.Click
-        ti.Text = "Profit & Loss Account for the Year Ended on " & dp2.Text
+        ti.Text = "Profit && Loss Account for the Year Ended on " & dp2.Text
         Try
             Try
                 If cn.State = ConnectionState.Closed Then
