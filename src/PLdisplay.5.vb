@@ -140,13 +140,13 @@ Partial Public Class PLdisplay
             cmd.ExecuteNonQuery()
             ListShow(table, dg)
         Catch ex As Exception
-
+            MsgBox("Entry not saved." & ex.ToString)
         Finally
             cn.Close()
         End Try
     End Sub
 
-    Private Sub ListRemove(ByVal table As String, ByVal ac As ComboBox)
+    Private Sub ListRemove(ByVal table As String, ByVal ac As ComboBox, ByVal dg As DataGridView)
         Try
             If cn.State = ConnectionState.Closed Then
                 cn.Open()
@@ -155,6 +155,7 @@ Partial Public Class PLdisplay
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Ledger", ac.Text)
             cmd.ExecuteNonQuery()
+            ListShow(table, dg)
         Catch ex As Exception
 
         Finally
@@ -195,19 +196,19 @@ Partial Public Class PLdisplay
     End Sub
 
     Private Sub CostRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CostRemo.Click
-        ListRemove("PLCost", costAc)
+        ListRemove("PLCost", costAc, dg2)
     End Sub
 
     Private Sub SalRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalRemo.Click
-        ListRemove("PLSalary", salAc)
+        ListRemove("PLSalary", salAc, dg3)
     End Sub
 
     Private Sub ExpRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpRemo.Click
-        ListRemove("PLExpense", expAc)
+        ListRemove("PLExpense", expAc, dg4)
     End Sub
 
     Private Sub BankRemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BankRemo.Click
-        ListRemove("PLBank", BankAc)
+        ListRemove("PLBank", BankAc, dg5)
     End Sub
 
     Private Sub dg2_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg2.CellClick
