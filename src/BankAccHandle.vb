@@ -355,6 +355,10 @@ Public Class BankAccHandle
                         st = "update LedgerPrint set OpenDate='" & ob2 & "',OpenDrCr='Cr',OpenDebit=" & od & ",OpenCredit=0"
                     ElseIf odc = 0 And od = 0 Then
                         st = "update LedgerPrint set OpenDate='" & ob2 & "',OpenDrCr='',OpenDebit=0,OpenCredit=0"
+                    ElseIf od - odc > 0 Then
+                        st = "update LedgerPrint set OpenDate='" & ob2 & "',OpenDrCr='Cr',OpenDebit=" & (od - odc) & ",OpenCredit=0"
+                    Else
+                        st = "update LedgerPrint set OpenDate='" & ob2 & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(od - odc)
                     End If
                     cmd = New OleDbCommand(st, cn)
                     cmd.ExecuteNonQuery()

@@ -286,6 +286,10 @@ Partial Public Class LedgerEntry
                         st = "update LedgerPrint set OpenDate='" & opDat & "',OpenDrCr='Cr',OpenDebit=" & co2 & ",OpenCredit=0"
                     ElseIf co4 = 0 And co2 = 0 Then
                         st = "update LedgerPrint set OpenDate='" & opDat & "',OpenDrCr='',OpenDebit=0,OpenCredit=0"
+                    ElseIf co2 - co4 > 0 Then
+                        st = "update LedgerPrint set OpenDate='" & opDat & "',OpenDrCr='Cr',OpenDebit=" & (co2 - co4) & ",OpenCredit=0"
+                    Else
+                        st = "update LedgerPrint set OpenDate='" & opDat & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(co2 - co4)
                     End If
 
                     cmd = New OleDbCommand(st, cn)
