@@ -117,6 +117,19 @@ Public Class BuiltFormsTests
         Dim rp = Report()
         Assert.Equal(1, rp.Rows.Count)
         Assert.Equal({"3000", "0", "0", "2500", "Available Balance=2500"}, {CStr(rp.Rows(0)("OpenDebit")), CStr(rp.Rows(0)("OpenCredit")), CStr(rp.Rows(0)("CloseDebit")), CStr(rp.Rows(0)("CloseCredit")), rp.Rows(0)("Remark")})
+        ' A master opening dated in the range with both amounts opens at their net.
+        Exec("update Ledger set OpenCr=400, OpenDate='10-12-2026' where IDno=100")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of BankBook)()
+            f.leg.Text = "State Bank-C/A, 1234"
+            f.dp1.Value = New Date(2026, 12, 10)
+            f.dp2.Value = New Date(2026, 12, 31)
+            Click(f, "print")
+            f.Close()
+            Assert.DoesNotContain("Exception", boxes.All)
+        End Using
+        rp = Report()
+        Assert.Equal({"Cr", "600"}, {rp.Rows(0)("OpenDrCr"), CStr(rp.Rows(0)("OpenDebit"))})
     End Sub
 
     <Fact>
@@ -140,8 +153,13 @@ Public Class BuiltFormsTests
     <Fact>
     Public Sub CashReceiptIsShownPickedAndDeleted()
         MakeLedger(100, "Ram Traders", "Sundry Debtors", "Assets")
+        MakeLedger(101, "Dealer A", "M.R.Dealer", "Assets")
         Using boxes As New MsgBoxes
             Dim f = Open(Of CashReceive)()
+            ' Listed by group, the party box keeps that list when it is opened.
+            f.rd22.PerformClick()
+            Run(f, "recFrom_Click")
+            Assert.DoesNotContain("Dealer A", f.recFrom.Items.Cast(Of String))
             f.recFrom.Text = "Ram Traders"
             Click(f, "save")
             Assert.Contains("Empty  Amount.", boxes.All)
@@ -289,6 +307,11 @@ Public Class BuiltFormsTests
             Click(f, "Button2")
             Assert.Equal(pages + 1, f.PrintDocument1.PagesPrinted)
             Assert.Contains("No.of Items=2,  Total Bags=14", boxes.Texts.Last())
+            ' A vehicle with no sale that day saves nothing and says so.
+            Click(f, "cnew")
+            f.tno.Text = "WB02"
+            Click(f, "Button1")
+            Assert.Equal("No Sale for the Date.", boxes.Texts.Last())
             f.Close()
         End Using
     End Sub

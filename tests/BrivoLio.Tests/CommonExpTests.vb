@@ -186,7 +186,9 @@ Public Class CommonExpTests
         Using boxes As New MsgBoxes
             CashVoucher("Donation", "").Close()
             CashVoucher("", "100").Close()
-            Assert.Equal("Empty Ledger or Amount. | 'Under-Ledger' Box is Empty.", boxes.All)
+            ' A shown detail panel with its name left empty stops the save before the voucher.
+            CashVoucher("Donation", "100", Sub(f) f.common.Visible = True).Close()
+            Assert.Equal("Empty Ledger or Amount. | 'Under-Ledger' Box is Empty. | Name Not Selected.", boxes.All)
             Assert.Equal(0, Rows("select * from Voucher").Count)
         End Using
     End Sub

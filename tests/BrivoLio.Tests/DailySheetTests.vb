@@ -53,6 +53,9 @@ Public Class DailySheetTests
             Put(f, "dAmt1", "")
             Click(f, "save1")
             Assert.Contains("Empty  Amount.", boxes.Texts)
+            ' A mistyped amount writes no voucher either.
+            Put(f, "dAmt1", "3OO")
+            Click(f, "save1")
             Assert.Equal(2, Rows("select * from Voucher").Count)
 
             CellClick(f, "dg3", 0)

@@ -103,6 +103,7 @@ Public Class PLBSTests
 
             Click(f, "LoanRemo")
             Assert.Equal(0L, Scalar("select count(*) from BSLoan"))
+            Assert.Equal(0, CType(f.dg2.DataSource, DataSet).Tables("cha").Rows.Count)
             f.cBal.Text = "0"
             Click(f, "reset")
             Assert.Equal("5000", f.cBal.Text)
@@ -136,6 +137,7 @@ Public Class PLBSTests
             Assert.Equal({"Mill Expenses", "70"}, {f.costAc.Text, f.costAmt.Text})
             Click(f, "CostRemo")
             Assert.Equal(0L, Scalar("select count(*) from PLCost"))
+            Assert.Equal(0, CType(f.dg2.DataSource, DataSet).Tables("cha").Rows.Count)
             Assert.Equal("", boxes.All)
             f.Close()
         End Using

@@ -81,6 +81,10 @@ Public Class PurchaseRiceTests
             Assert.Equal(27500.0, Scalar("select NetAmount from PurchaseMaster"))
             Assert.Equal(New Object() {1.0, "Dr", "Purchase Journal", 0.0, 27500.0}, Rows("select vNo,DrCr,vType,Debit,Credit from L101")(0).ItemArray)
             Assert.Contains("Successfully Ledger Saved.", boxes.All)
+            ' Paid from a bank holding 30000, the preview shows what is left.
+            f.toBal.Text = "30000"
+            Raise(f, "bal_Click")
+            Assert.Equal("2500", f.bal.Text)
         End Using
     End Sub
 

@@ -114,6 +114,10 @@ Public Class SaleOthersTests
                 Assert.Equal(0, Rows("select * from " & t).Count)
             Next
             Assert.Equal("0", Delivered("Potash"))
+            ' A blank tax amount leaves the total tax as it was.
+            f.CGSTamt.Text = ""
+            Run(f, "ttax_Click")
+            Run(f, "amt_Leave")
             f.Close()
             Assert.DoesNotContain("Exception", boxes.All)
         End Using
