@@ -1,4 +1,0 @@
-Partial Class BSdisplay
-    Inherits System.Windows.Forms.Form
-
-End Class
