@@ -377,7 +377,7 @@ Partial Public Class BSdisplay
     End Sub
 
 
-    Private Sub PLdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub BSdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As New DataSet
 
         st = "select * from Ledger order by LName"

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Partial Public Class DailySheetBank
     Inherits System.Windows.Forms.Form
 
-    Private Sub PLdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DailySheetBank_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As New DataSet
 
         st = "select * from Ledger order by LName"

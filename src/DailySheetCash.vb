@@ -88,7 +88,7 @@ Partial Public Class DailySheetCash
     End Sub
 
 
-    Private Sub PLdisplay_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DailySheetCash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As New DataSet
 
         st = "select * from Ledger order by LName"

@@ -43,7 +43,7 @@ Partial Public Class SaleOthers
 
     End Sub
 
-    Private Sub RiceSupply_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaleOthers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         new_inv_Click(sender, e)
         initItem()
 
