@@ -88,7 +88,7 @@ Partial Public Class PLdisplay
         End Try
     End Sub
 
-    Private Sub SecAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expAc.SelectedIndexChanged
+    Private Sub expAc_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles expAc.SelectedIndexChanged
         Try
             Dim con As Double
             Dim co As Integer
