@@ -211,10 +211,6 @@ Partial Public Class CommonExp
                 ' Each detail insert has its own Try, so a failure there is shown and the ledger
                 ' posting still goes ahead.
                 Try
-                    If fNam.Text = "" Or fQty.Text = "" Then
-                        MsgBox("Fual Type Not Selected.")
-                        Exit Sub
-                    End If
                     st = "insert into FualItem values(?,?,?,?)"
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", vno.Text)
@@ -261,10 +257,6 @@ Partial Public Class CommonExp
                     ElseIf rdAdv.Checked = True Then
                         wagNa = "Advance"
                     End If
-                    If cnam.Text = "" Or camt.Text = "" Or cMon.Text = "" Then
-                        MsgBox("Month/Name/Amount Not Selected.")
-                        Exit Sub
-                    End If
                     st = "insert into BonusSalaryItem values(?,?,?,?,?,?,?,?)"
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", vno.Text)
@@ -282,10 +274,6 @@ Partial Public Class CommonExp
             ElseIf repair.Visible = True Then
             ElseIf Depre.Visible = True Then
                 Try
-                    If asNam.Text = "" Or curVal.Text = "" Or dVal.Text = "" Then
-                        MsgBox("Name/Amount Not Selected.")
-                        Exit Sub
-                    End If
                     st = "insert into DepreItem values(?,?,?,?,?,?)"
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", vno.Text)
@@ -300,10 +288,6 @@ Partial Public Class CommonExp
                 End Try
             ElseIf common.Visible = True Then
                 Try
-                    If comNa.Text = "" Then
-                        MsgBox("Name Not Selected.")
-                        Exit Sub
-                    End If
                     st = "insert into CommonItem values(?,?,?,?,?,?,?)"
                     cmd = New OleDbCommand(st, cn)
                     cmd.Parameters.AddWithValue("?", vno.Text)
