@@ -295,13 +295,10 @@ Public Class BankBook
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & opDr & ",OpenCredit=0"
                     ElseIf opCr = 0 And opDr = 0 Then
                         st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='',OpenDebit=0,OpenCredit=0"
+                    ElseIf opDr - opCr > 0 Then
+                        st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & (opDr - opCr) & ",OpenCredit=0"
                     Else
-                        Dim opNet As Double = opDr - opCr
-                        If opNet > 0.0 Then
-                            st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Cr',OpenDebit=" & opNet & ",OpenCredit=0"
-                        Else
-                            st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(opNet)
-                        End If
+                        st = "update LedgerPrint set OpenDate='" & odate & "',OpenDrCr='Dr',OpenDebit=0,OpenCredit=" & Math.Abs(opDr - opCr)
                     End If
                     cmd = New OleDb.OleDbCommand(st, cn)
                     cmd.ExecuteNonQuery()
