@@ -13,9 +13,10 @@ Partial Public Class BSdisplay
             adp = New OleDbDataAdapter(st, cn)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
-            ' Slots from 4 up to 7 are filled here, one per ledger in query order.
+            ' Slots from 4 up to 7 are filled here, one per ledger in query order; a ledger past
+            ' the fourth has no slot and is left out.
             Dim j As Integer = 4
-            For i = 0 To r - 1
+            For i = 0 To Math.Min(r, 4) - 1
                 Dim ID As Integer = CInt(ds1.Tables("cha").Rows(i).Item(0).ToString)
                 Dim LName As String = ds1.Tables("cha").Rows(i).Item(1).ToString
 
@@ -68,9 +69,9 @@ Partial Public Class BSdisplay
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             ' Income slots start again at 4 in the by columns, independent of how many expense
-            ' slots were used.
+            ' slots were used. As above, only four ledgers have a slot.
             j = 4
-            For i = 0 To r - 1
+            For i = 0 To Math.Min(r, 4) - 1
                 Dim ID As Integer = CInt(ds1.Tables("cha").Rows(i).Item(0).ToString)
                 Dim LName As String = ds1.Tables("cha").Rows(i).Item(1).ToString
 
@@ -432,10 +433,9 @@ Partial Public Class BSdisplay
                 r = adp.Fill(LL, "cha")
                 If r <> 0 Then
                     opType = LL.Tables("cha").Rows(0).Item(7).ToString
-                    ' CDbl throws on an empty opening balance. The outer Catch then ends the whole
-                    ' loop and returns the partial total.
-                    openBal = CDbl(LL.Tables("cha").Rows(0).Item(8).ToString)
-                    CrBal = CDbl(LL.Tables("cha").Rows(0).Item(9).ToString)
+                    ' Val reads an empty opening balance as 0.
+                    openBal = Val(LL.Tables("cha").Rows(0).Item(8).ToString)
+                    CrBal = Val(LL.Tables("cha").Rows(0).Item(9).ToString)
 
                 Else
                     Continue For
@@ -447,9 +447,8 @@ Partial Public Class BSdisplay
                     adp = New OleDbDataAdapter(st, cn)
                     r = adp.Fill(dsI, "INV")
 
-                    ' A ledger with no entries is skipped here, so its opening balances are never
-                    ' counted.
-                    If r = 0 Then
+                    ' A ledger with no entries and no opening balance is skipped here.
+                    If r = 0 And openBal = 0 And CrBal = 0 Then
                         Continue For
                     End If
 
@@ -515,8 +514,8 @@ Partial Public Class BSdisplay
                 r = adp.Fill(LL, "cha")
                 If r <> 0 Then
                     opType = LL.Tables("cha").Rows(0).Item(7).ToString
-                    openBal = CDbl(LL.Tables("cha").Rows(0).Item(8).ToString)
-                    CrBal = CDbl(LL.Tables("cha").Rows(0).Item(9).ToString)
+                    openBal = Val(LL.Tables("cha").Rows(0).Item(8).ToString)
+                    CrBal = Val(LL.Tables("cha").Rows(0).Item(9).ToString)
 
                 Else
                     Continue For
@@ -528,7 +527,7 @@ Partial Public Class BSdisplay
                     adp = New OleDbDataAdapter(st, cn)
                     r = adp.Fill(dsI, "INV")
 
-                    If r = 0 Then
+                    If r = 0 And openBal = 0 And CrBal = 0 Then
                         Continue For
                     End If
 

@@ -18,10 +18,10 @@ Partial Public Class PLdisplay
 
             Dim ll As Integer
             Dim totamt1 As Double
-            ' Direct expense ledgers fill slots to4 upward, one slot per ledger, in the order the
-            ' query returns them.
+            ' Direct expense ledgers fill slots to4 up to to7, one slot per ledger, in the order the
+            ' query returns them; a ledger past the fourth has no slot and is left out.
             Dim toloc As Integer = (4)
-            For ll = 0 To (r - 1)
+            For ll = 0 To (Math.Min(r, 4) - 1)
                 ' Column 0 of Ledger is the ledger number. It names that ledger's own transaction
                 ' table, L<number>.
                 Dim mm As Integer = ds1.Tables("cha").Rows(ll).Item(0).ToString
@@ -68,7 +68,7 @@ Partial Public Class PLdisplay
             r = adp.Fill(ds1, "cha")
 
             toloc = (4)
-            For ll = 0 To (r - 1)
+            For ll = 0 To (Math.Min(r, 4) - 1)
                 Dim mm As Integer = ds1.Tables("cha").Rows(ll).Item(0).ToString
                 Dim mmlname As String = ds1.Tables("cha").Rows(ll).Item(1).ToString
 
@@ -401,8 +401,8 @@ Partial Public Class PLdisplay
                     r = adp.Fill(dsOP, "cha")
                     If r <> 0 Then
                         optyp = dsOP.Tables("cha").Rows(0).Item(7).ToString
-                        opval = dsOP.Tables("cha").Rows(0).Item(8).ToString
-                        opvalDr = dsOP.Tables("cha").Rows(0).Item(9).ToString
+                        opval = Val(dsOP.Tables("cha").Rows(0).Item(8).ToString)
+                        opvalDr = Val(dsOP.Tables("cha").Rows(0).Item(9).ToString)
                     Else
                         GoTo xy
                     End If
@@ -414,9 +414,9 @@ Partial Public Class PLdisplay
                         st = "SELECT * from L" & ldgno
                         adp = New OleDb.OleDbDataAdapter(st, cn)
                         r = adp.Fill(dsInv, "INV")
-                        ' A ledger whose L table has no rows is skipped entirely, even if it has
-                        ' an opening balance in Ledger columns 8 and 9.
-                        If r = 0 Then GoTo xy
+                        ' A ledger whose L table has no rows and that has no opening balance in
+                        ' Ledger columns 8 and 9 is skipped.
+                        If r = 0 And opval = 0 And opvalDr = 0 Then GoTo xy
 
                         For i As Integer = 0 To (r - 1)
                             ' Val returns 0 for blank or non-numeric text, so such entries add
@@ -476,8 +476,8 @@ xy:
                     r = adp.Fill(dsOP, "cha")
                     If r <> 0 Then
                         optyp = dsOP.Tables("cha").Rows(0).Item(7).ToString
-                        opval = dsOP.Tables("cha").Rows(0).Item(8).ToString
-                        opvalDr = dsOP.Tables("cha").Rows(0).Item(9).ToString
+                        opval = Val(dsOP.Tables("cha").Rows(0).Item(8).ToString)
+                        opvalDr = Val(dsOP.Tables("cha").Rows(0).Item(9).ToString)
                     Else
                         GoTo xy
                     End If
@@ -489,7 +489,7 @@ xy:
                         st = "SELECT * from L" & ldgno
                         adp = New OleDb.OleDbDataAdapter(st, cn)
                         r = adp.Fill(dsInv, "INV")
-                        If r = 0 Then GoTo xy
+                        If r = 0 And opval = 0 And opvalDr = 0 Then GoTo xy
 
                         For i As Integer = 0 To (r - 1)
                             crb = crb + Val(dsInv.Tables("INV").Rows(i).Item(5).ToString())

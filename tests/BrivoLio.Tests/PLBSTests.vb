@@ -80,6 +80,24 @@ Public Class PLBSTests
         End Using
     End Sub
 
+    ''' <summary>Both statements have four slots for other direct expenses and incomes: five of each fill them and stop.</summary>
+    <Fact>
+    Public Sub DirectLedgersPastTheFourSlotsAreLeftOut()
+        Books()
+        For id = 62 To 65
+            MakeLedger(id, "Expense " & id, "Direct Expenses", "")
+            MakeLedger(id + 10, "Income " & id, "Direct Incomes", "")
+        Next
+        Using boxes As New MsgBoxes
+            Dim pl = Open(Of PLdisplay)()
+            Click(pl, "BalSheet")
+            Dim bs = Open(Of BSdisplay)()
+            Click(bs, "disp")
+            Assert.Equal("", boxes.All)
+            Assert.Equal("Expense 64|Income 64", J(Rows("select * from PLToByMaster")(0), "to7", "by7"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub BalanceSheetSavesResetsAndRemoves()
         MakeLedger(61, "Term Loan", "Secured Loans", "")
