@@ -472,14 +472,21 @@ Public Class BagHandle
         Next
     End Sub
     Private Sub rBuy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rBuy.SelectedIndexChanged
-        ' Choosing a party switches to Credit with BAGS as the from-ledger. Setting Checked in
-        ' code raises CheckedChanged but not Click, so rd33_Click, which would clear rBuy, does
-        ' not run.
+        ' Choosing a party switches to Credit with BAGS as the from-ledger; the BAGS or blank
+        ' that Cash, NEFT and New write into rBuy does not. Setting Checked in code raises
+        ' CheckedChanged but not Click, so rd33_Click, which would clear rBuy, does not run.
+        If rBuy.Text = "BAGS" Or rBuy.Text = "" Then Exit Sub
         rd33.Checked = True
         lna.Text = "BAGS"
     End Sub
 
+    ''' <summary>
+    ''' True once dele_Click has deleted the entry; updat_Click saves anew only then.
+    ''' </summary>
+    Dim deleted As Boolean
+
     Private Sub dele_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dele.Click
+        deleted = False
         If MessageBox.Show(" Confirm Delete/Update ? Data will be deleted/updated permanently.", "Delete-Update", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then Exit Sub
 
         Dim r1 As Integer
@@ -546,6 +553,7 @@ Public Class BagHandle
             cmd = SqlCmd(st, CDbl(vno.Text))
             cmd.ExecuteNonQuery()
 
+            deleted = True
             MsgBox(" Successfully Delete.")
         Catch ex As Exception
             MsgBox("Empty Data or Improper Data Enter. Check Properly.")
@@ -561,9 +569,11 @@ Public Class BagHandle
                 Exit Sub
             End If
             ' An update is a delete followed by a fresh save under the same TranNo. dele_Click
-            ' asks for its own confirmation. The save draws a new voucher number from max(vNo)+1,
-            ' taken after the old voucher has been removed.
+            ' asks for its own confirmation; when it deletes nothing, nothing is saved. The save
+            ' draws a new voucher number from max(vNo)+1, taken after the old voucher has been
+            ' removed.
             Call dele_Click(sender, e)
+            If Not deleted Then Exit Sub
             Call saveMaster_Click(sender, e)
         Catch ex As Exception
             MsgBox("Empty Data or Improper Data Enter. Check Properly.")

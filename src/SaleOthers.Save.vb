@@ -71,8 +71,8 @@ Partial Public Class SaleOthers
 
     Private Sub cBuy_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cBuy.SelectedIndexChanged
         ' Setting Checked from code does not raise rd33.Click, so the panel and field resets in
-        ' rd33_Click do not run here.
-        rd33.Checked = True
+        ' rd33_Click do not run here. The Direct Sale that rd11_Click writes keeps Cash.
+        If cBuy.Text <> "Direct Sale" Then rd33.Checked = True
         Try
             st = "select * from Ledger where Lname=?"
             adp = New OleDb.OleDbDataAdapter(st, cn)

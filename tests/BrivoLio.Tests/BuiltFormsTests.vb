@@ -27,6 +27,10 @@ Public Class BuiltFormsTests
             Click(f, "saveMaster")
             Assert.Contains("'Issue To / Purchase From'", boxes.All)
             f.Trd2.Checked = True
+            ' With the party list loaded, Cash keeps its mode and ledger.
+            Run(f, "rBuy_Click")
+            f.rd11.PerformClick()
+            Assert.Equal({"True", "Cash"}, {CStr(f.rd11.Checked), f.lna.Text})
             f.rd11.Checked = True
             f.lna.Text = "Cash"
             f.rBuy.Text = "BAGS"
@@ -48,6 +52,12 @@ Public Class BuiltFormsTests
             Assert.Equal("50", CStr(Scalar("select Production from stockBAG where SDate='10-12-2026'")))
             Assert.Equal("625", CStr(Scalar("select Credit from L1 where vNo=1")))
             Assert.Equal(1, Rows("select * from Voucher").Count)
+            ' A locked entry is not deleted, so the update saves nothing anew.
+            Dim mode = Scalar("select PayMode from Bag")
+            Exec("update Bag set PayMode='lock'")
+            Click(f, "updat")
+            Assert.Equal({1, 1}, {Rows("select * from Bag").Count, Rows("select * from Voucher").Count})
+            Exec("update Bag set PayMode=?", mode)
             f.dp1.Value = New Date(2026, 12, 1)
             f.dp2.Value = New Date(2026, 12, 31)
             Click(f, "print")

@@ -45,6 +45,7 @@ Public Class SaleOthersTests
         Using boxes As New MsgBoxes
             MakeLedger(100, "Direct Sale", "Sundry Debtors", "Assets")
             Dim f = Open(Of SaleOthers)()
+            Run(f, "cBuy_Click")
             f.rd11.PerformClick()
             f.bNam.Text = "Ram Traders"
             Click(f, "saveMaster")
