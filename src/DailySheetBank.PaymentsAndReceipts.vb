@@ -259,6 +259,7 @@ Partial Public Class DailySheetBank
         Dim ds1 As DataSet
         Dim lidB As Integer
         lidB = LedgerId(Blna.Text)
+        If lidB = 0 Then MsgBox(Blna.Text & " Invalid Ledger.") : Exit Sub
         ' Lists only payment rows of the chosen bank ledger for the picked date. cdate on both
         ' sides makes the match a date comparison, not a text comparison.
         st = "select * from L" & lidB & " where vType='Payment Journal' and cdate(vDate)=cdate(?) order by cdate(VDate),VNo"

@@ -367,6 +367,7 @@ Partial Public Class DailySheetBank
         End If
         Dim objId As Integer
         objId = LedgerId((Blna.Text))
+        If objId = 0 Then MsgBox(Blna.Text & " Invalid Ledger.") : Exit Sub
         ' CDate on both sides compares calendar dates whatever text format vDate is stored in; the
         ' picker text follows the current culture.
         st = "select * from L" & objId & " where vType='Receipt Journal'  and cdate(vDate)=cdate(?) order by cdate(VDate),VNo"
@@ -491,6 +492,9 @@ Partial Public Class DailySheetBank
             Return
         End If
         If bag.Text = "" Or qt.Text = "" Or comm.Text = "" Or cBuy.Text = "" Or cNo.Text = "" Or lna3.Text = "" Then MsgBox(" Empty Data.") : Exit Sub
+        ' The commodity's ledger is checked before anything of the item is written.
+        led = LedgerId(comm.Text)
+        If led = 0 Then MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.") : Exit Sub
 
         st = "select * from SaleMaster where Challan=?"
         adp = New OleDbDataAdapter(st, cn)
@@ -557,10 +561,6 @@ Partial Public Class DailySheetBank
 
             '--------------- L4 ---------------
             If cn.State = ConnectionState.Closed Then cn.Open()
-            led = LedgerId(comm.Text)
-            ' Leaving here keeps the SaleItem, stock and Bag rows already written. Finally still
-            ' closes the connection.
-            If led = 0 Then MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.") : Exit Sub
             Try
                 saa = {"insert into L", led, " values(?,'", dDat.Text, "','Dr',?,'Sale Journal',0,?,?)"}
                 st = String.Concat(saa)
@@ -571,6 +571,7 @@ Partial Public Class DailySheetBank
                 cmd.Parameters.AddWithValue("?", crem.Text)
                 cmd.ExecuteNonQuery()
             Catch thr
+                Throw
             End Try
 
             '---------------------------

@@ -127,6 +127,9 @@ Partial Public Class DailySheetCash
         Dim saa() As String
 
         If bag.Text = "" Or qt.Text = "" Or comm.Text = "" Or cBuy.Text = "" Or cNo.Text = "" Or lna3.Text = "" Then MsgBox(" Empty Data.") : Exit Sub
+        ' The commodity's ledger is checked before anything of the item is written.
+        led = LedgerId(comm.Text)
+        If led = 0 Then MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.") : Exit Sub
 
         st = "select * from SaleMaster where Challan=?"
         adp = New OleDbDataAdapter(st, cn)
@@ -193,10 +196,6 @@ Partial Public Class DailySheetCash
 
             '--------------- L4 ---------------
             If cn.State = ConnectionState.Closed Then cn.Open()
-            led = LedgerId(comm.Text)
-            ' Leaving here keeps the SaleItem, stock and Bag rows already written. Finally still
-            ' closes the connection.
-            If led = 0 Then MsgBox(comm.Text & " Invalid Ledger. Create New Ledger.") : Exit Sub
             Try
                 saa = {"insert into L", led, " values(?,'", dDat.Text, "','Dr',?,'Sale',0,?,?)"}
                 st = String.Concat(saa)
@@ -207,6 +206,7 @@ Partial Public Class DailySheetCash
                 cmd.Parameters.AddWithValue("?", crem.Text)
                 cmd.ExecuteNonQuery()
             Catch thr
+                Throw
             End Try
 
             '---------------------------

@@ -85,6 +85,10 @@ Public Class DailySheetTests
             Click(f, "bsave_1")
             Put(f, "comm", "Potash", "TyNa", "25Kg", "bag", "4", "qt", "2", "rat", "300", "amt", "600", "net", "600")
             Click(f, "bsave_1")
+            ' A commodity without a ledger is refused before anything of it is written.
+            Put(f, "comm", "Sulphur")
+            Click(f, "bsave_1")
+            Assert.Contains("Sulphur Invalid Ledger. Create New Ledger.", boxes.Texts)
             Dim v = Scalar("select vNo from SaleMaster where Challan=1")
             Assert.Equal({"1 Ram Traders " & v & " " & name}, Lines("select Challan, Buyer, vNo, Ledger from SaleMaster"))
             Assert.Equal({"1 Urea 10 50 5 200 1000 0 0 0 0 1000 50Kg 0 0 ", "1 Potash 4 50 2 300 600 0 0 0 0 600 25Kg 0 0 "}, Lines("select * from SaleItem"))
@@ -104,6 +108,10 @@ Public Class DailySheetTests
             Assert.Equal({"Urea"}, Lines("select Commodity from Bag"))
             Assert.Equal(0, Rows("select * from L" & potash).Count)
             Assert.Equal("1", Ctl(f, "co3").Text)
+            ' A second Urea line cannot post under the memo's voucher again, and says so.
+            Put(f, "comm", "Urea", "TyNa", "50Kg", "bag", "10", "qt", "5", "rat", "200", "amt", "1000", "net", "1000")
+            Click(f, "bsave_1")
+            Assert.StartsWith("Challan Already Exist. Improper Data.", boxes.Texts.Last())
 
             Click(f, "cDELETE")
             Assert.Contains(" Successfully Delete Challan.", boxes.Texts)
@@ -128,6 +136,11 @@ Public Class DailySheetTests
             Assert.Equal({"Bank Ledger Not Given.", "Bank Ledger Not Given.", "Ram Traders Invalid Ledger. Create New Ledger."}, boxes.Texts.Where(Function(t) t.Contains("Ledger")))
             Assert.Equal({"0 State Bank"}, Lines("select NetAmount, Ledger from SaleMaster"))
             Assert.Equal(0, Rows("select * from Voucher").Count)
+            ' A bank without a ledger lists nothing.
+            Put(f, "Blna", "Canara")
+            Click(f, "show1")
+            Click(f, "show2")
+            Assert.Equal({"Canara Invalid Ledger.", "Canara Invalid Ledger."}, boxes.Texts.Skip(boxes.Texts.Count - 2))
             f.Close()
         End Using
     End Sub
