@@ -79,19 +79,21 @@ Partial Public Class riceBill
             Next
             'Code for Next Bill No.
 
-            st = "select max(BILL_NO) from billMaster"
+            st = "select max(BILL_NO) from billMaster where BILL_NO between ? and ?"
             adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", busi.Text * 10000)
+            adp.SelectCommand.Parameters.AddWithValue("?", busi.Text * 10000 + 9999)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             If ds1.Tables("cha").Rows(0)(0).ToString = "" Then
-                ' An empty bill table leaves max() as DBNull, so the first bill becomes busi *
+                ' No bill of this busi leaves max() as DBNull, so the first bill becomes busi *
                 ' 10000 + 1. Substring(4) drops the first four characters to show the short
                 ' number, e.g. busi 1234 gives 12340001, shown as "0001".
                 bno.Text = ((CDbl(busi.Text) * 10000) + 1).ToString.Substring(4)
             Else
                 ' The string max plus 1 is converted to a number, e.g. 12340041 becomes 12340042,
-                ' shown as "0042". The next bill number follows the highest stored one, not the
-                ' count of bills.
+                ' shown as "0042". The next bill number follows the highest stored one of this
+                ' busi, not the count of bills.
                 b = ds1.Tables("cha").Rows(0)(0).ToString + 1
                 bno.Text = b.ToString.Substring(4)
             End If
@@ -330,8 +332,10 @@ Partial Public Class riceBill
             Next
             'Code for Next Bill No.
 
-            st = "select max(BILL_NO) from billMaster"
+            st = "select max(BILL_NO) from billMaster where BILL_NO between ? and ?"
             adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", busi.Text * 10000)
+            adp.SelectCommand.Parameters.AddWithValue("?", busi.Text * 10000 + 9999)
             ds1 = New DataSet
             r = adp.Fill(ds1, "cha")
             If ds1.Tables("cha").Rows(0)(0).ToString = "" Then

@@ -115,4 +115,31 @@ Public Class RiceBillTests
             Assert.DoesNotContain("Successfully Saved", boxes.All)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub BillWhoseHeaderFailsIsNotReportedSaved()
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of riceBill)()
+            f.cno.Text = ""
+            SaveItem(f, "Rice", "3")
+            f.Close()
+            Assert.Equal(0, Rows("select * from BillMaster").Count)
+            Assert.DoesNotContain("Successfully Saved", boxes.All)
+        End Using
+    End Sub
+
+    ''' <summary>A bill of another business code leaves this one's numbers starting at 0001.</summary>
+    <Fact>
+    Public Sub NextBillNumberCountsThisBusinessAlone()
+        Exec("insert into BillMaster(BILL_NO) values(16170057)")
+        Using boxes As New MsgBoxes
+            Dim f = Open(Of riceBill)()
+            Assert.Equal("0001", f.bno.Text)
+            Click(f, "lrefresh")
+            Assert.Equal("0001", f.bno.Text)
+            Click(f, "cnew")
+            Assert.Equal("0001", f.bno.Text)
+            f.Close()
+        End Using
+    End Sub
 End Class
