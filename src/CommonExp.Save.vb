@@ -71,7 +71,7 @@ Partial Public Class CommonExp
 
     ''' <summary>
     ''' Returns the bank's first column as a number, or 0 when the name and account pair is not
-    ''' found. It also sets the payment option from the account type.
+    ''' found. It also sets the OD or C/A option from the account type.
     ''' </summary>
     Function BankFind(ByVal na As String, ByVal ac As String) As Long
         Dim ss As String = "select * from BankMaster where BName=? and AcNo=?"
@@ -87,9 +87,9 @@ Partial Public Class CommonExp
 
         ' Only "OD" and "C/A" are recognised; any other type leaves both options as they were.
         If ds.Tables("cha").Rows(0).Item(2).ToString = "OD" Then
-            rd11.Checked = True
+            rd1.Checked = True
         ElseIf ds.Tables("cha").Rows(0).Item(2).ToString = "C/A" Then
-            rd22.Checked = True
+            rd2.Checked = True
         Else
             MsgBox("A/C Type Not Given.")
         End If

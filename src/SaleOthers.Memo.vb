@@ -253,9 +253,10 @@ Partial Public Class SaleOthers
                 Exit Sub
             End If
             If cn.State = ConnectionState.Closed Then cn.Open()
-            cmd = New OleDbCommand(st, cn)
-
-            cmd.ExecuteNonQuery()
+            ' The memo is saved as Save Memo (saveMaster) saves it, which hides its button once
+            ' the memo is written.
+            Call saveMaster_Click(sender, e)
+            If saveMaster.Visible Then Exit Sub
 
 
             SAVE.Enabled = False
